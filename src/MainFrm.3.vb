@@ -398,7 +398,7 @@ Partial Public Class MainFrm
         End If
     End Sub
 
-    Private Sub MainFrm_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub MainFrm_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' This call writes changed My.Settings values, such as Hint, to disk.
         My.Settings.Save()
     End Sub

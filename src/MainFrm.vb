@@ -9,7 +9,7 @@ Partial Public Class MainFrm
     ''' it runs while Init.FormIsStartingUp is True, and the flag is reset only after the checkbox
     ''' has been set.
     ''' </summary>
-    Private Sub MainFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MainFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'trigger event handlers
         Init.FormIsStartingUp = True

@@ -24,10 +24,10 @@ Public Class graphics
 
         ' A throw always totals 2 to 12, so a zero total means that player has not thrown yet this
         ' round. The next player is prompted to throw.
-        If (PlayerSequence.Item(CurrentPlayer).DobbelstenenTotaal = 0) Or (PlayerSequence(x).DobbelstenenTotaal = 0) Then
+        If (PlayerSequence(CurrentPlayer).DobbelstenenTotaal = 0) Or (PlayerSequence(x).DobbelstenenTotaal = 0) Then
             System.Threading.Thread.Sleep(500)
-            Me.txt_info.Text = PlayerSequence.Item(CurrentPlayer).myAlias & " throw the Dice."
-            Select Case PlayerSequence.Item(CurrentPlayer).myColor
+            Me.txt_info.Text = PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
+            Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
                     Me.pb_curr_player.Image = Me.pb_green.Image
                 Case "Yellow"
@@ -41,9 +41,9 @@ Public Class graphics
                 Call pb_cast_Click(Nothing, Nothing)
             End If
 
-        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal = PlayerSequence.Item(x).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal = PlayerSequence(x).DobbelstenenTotaal Then
             Me.txt_info.Text = "Both players threw " & DobbelstenenTotaal & ". " & Chr(13) & Chr(10) & PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
-            Select Case PlayerSequence.Item(CurrentPlayer).myColor
+            Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
                     Me.pb_curr_player.Image = Me.pb_green.Image
                 Case "Yellow"
@@ -54,7 +54,7 @@ Public Class graphics
             If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
                 Call pb_cast_Click(Nothing, Nothing)
             End If
-        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal > PlayerSequence.Item(x).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal > PlayerSequence(x).DobbelstenenTotaal Then
             System.Threading.Thread.Sleep(500)
 
             myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & Chr(13) & Chr(10)
@@ -68,7 +68,7 @@ Public Class graphics
             Me.Dice_Panel.Parent = Me
 
             GameStage = "Running"
-            Select Case PlayerSequence.Item(CurrentPlayer).myColor
+            Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
                     Me.pb_curr_player.Image = Me.pb_green.Image
                     MainFrm.pctCurrPlayer.Image = Me.pb_green_75.Image
@@ -89,7 +89,7 @@ Public Class graphics
             If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
                 Call DoBestMove()
             End If
-        ElseIf PlayerSequence(x).DobbelstenenTotaal > PlayerSequence.Item(CurrentPlayer).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(x).DobbelstenenTotaal > PlayerSequence(CurrentPlayer).DobbelstenenTotaal Then
             System.Threading.Thread.Sleep(500)
 
             CurrentPlayer = x
@@ -103,7 +103,7 @@ Public Class graphics
             Me.Dice_Panel.Parent = Me
 
             GameStage = "Running"
-            Select Case PlayerSequence.Item(CurrentPlayer).myColor
+            Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
                     Me.pb_curr_player.Image = Me.pb_green.Image
                     MainFrm.pctCurrPlayer.Image = Me.pb_green_75.Image

@@ -1,0 +1,3 @@
+Public Class ChoosePlayers
+
+End Class

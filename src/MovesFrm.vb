@@ -1,0 +1,3 @@
+Public Class MovesFrm
+
+End Class

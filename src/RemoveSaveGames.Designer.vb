@@ -1,0 +1,6 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RemoveSaveGames
+    Inherits System.Windows.Forms.Form
+    Private Sub InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class RemoveSaveGames
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Restoregame
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Rollback
+
+End Class
