@@ -135,20 +135,18 @@ Partial Public Class MainFrm
 
             'return action
             If msgAnswer = MsgBoxResult.Ok OrElse msgAnswer = MsgBoxResult.Yes Then
-                ' The winner is picked by fixed slot, not by the other seat: a Yellow surrender
-                ' gives PlayerSequence(1) the win and any other colour gives PlayerSequence(0).
-                ' The text is right only while Yellow sits in slot 0. The colour test is an exact
-                ' match on "Yellow".
+                ' The winner is the other seat, and the picture shows the winner's colour. The
+                ' colour test is an exact match on "Yellow".
                 If PlayerSequence(CurrentPlayer).myColor = "Yellow" Then
-                    Winner = PlayerSequence(1).myAlias & " has won."
-                    pctCurrPlayer.Image = graphics.pb_yellow_75.Image
+                    Winner = PlayerSequence(1 - CurrentPlayer).myAlias & " has won."
+                    pctCurrPlayer.Image = graphics.pb_green_75.Image
                     ' The crown is moved to the top of the z-order before it is shown, so
                     ' overlapping board controls do not cover it.
                     crown.BringToFront()
                     crown.Visible = True
                 Else
-                    Winner = PlayerSequence(0).myAlias & " has won."
-                    pctCurrPlayer.Image = graphics.pb_green_75.Image
+                    Winner = PlayerSequence(1 - CurrentPlayer).myAlias & " has won."
+                    pctCurrPlayer.Image = graphics.pb_yellow_75.Image
                     crown.BringToFront()
                     crown.Visible = True
                 End If

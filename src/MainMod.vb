@@ -522,7 +522,7 @@ Module MainMod
             Case "Yellow"
         End Select
 
-        msg = msg & PlayerSequence(CurrentPlayer).myAlias & " wins the game."
+        msg = msg & PlayerSequence(1 - CurrentPlayer).myAlias & " wins the game."
         MsgBox(msg, MsgBoxStyle.Information, "Game Over")
         MainFrm.crown.Visible = True
         MainFrm.crown.BringToFront()

@@ -1,0 +1,151 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's board, MainFrm's default instance, on a thread of its own with a message loop,
+''' as the program does, and lets a test act on that thread. A dialog or message box that opens while
+''' a test acts is handed to the test's answers in turn; one that no answer expects fails the test.
+''' </summary>
+Friend Module Board
+
+    Private UiThread As Thread
+    Private ReadOnly Opened As New ManualResetEvent(False)
+    ''' <summary>The text of each message box answered during the last Run.</summary>
+    Friend Messages As New List(Of String)
+
+    ''' <summary>
+    ''' The default instances of the board's thread, taken there: the program keeps them a thread.
+    ''' </summary>
+    Friend Frm As MainFrm
+    Friend Art As graphics
+
+    ''' <summary>
+    ''' Runs Act on the board's thread. Forms that open meanwhile go to Answers, one each.
+    ''' </summary>
+    Friend Sub Run(Act As Action, ParamArray Answers() As Action(Of Form))
+        If UiThread Is Nothing Then
+            UiThread = New Thread(Sub()
+                                      Frm = Surakarta.My.MyProject.Forms.MainFrm
+                                      Art = Surakarta.My.MyProject.Forms.graphics
+                                      AddHandler Frm.Shown, Sub() Opened.Set()
+                                      Application.Run(Frm)
+                                  End Sub)
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.IsBackground = True
+            UiThread.Start()
+            If Not Opened.WaitOne(60000) Then Throw New TimeoutException("The board did not open.")
+        End If
+        Dim Failure As Exception = Nothing
+        Frm.Invoke(Sub()
+                       Messages.Clear()
+                       Dim Handled As New List(Of Form)
+                       Dim Answered As Integer = 0
+                       Dim Ticker As New System.Windows.Forms.Timer With {.Interval = 100}
+                       AddHandler Ticker.Tick,
+                           Sub()
+                               For Each Dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If Dialog Is Frm OrElse Not Dialog.Visible OrElse Handled.Contains(Dialog) Then Continue For
+                                   Handled.Add(Dialog)
+                                   Dim Text = TextOf(Dialog)
+                                   If Dialog.GetType().Name = "MessageBoxForm" Then Messages.Add(Text)
+                                   If Answered < Answers.Length Then
+                                       Answered += 1
+                                       Answers(Answered - 1)(Dialog)
+                                   Else
+                                       If Failure Is Nothing Then Failure = New Exception("Unexpected dialog: " & Text)
+                                       Dialog.Close()
+                                   End If
+                               Next
+                           End Sub
+                       Ticker.Start()
+                       Try
+                           Act()
+                       Catch ex As Exception
+                           Failure = ex
+                       Finally
+                           Ticker.Dispose()
+                       End Try
+                   End Sub)
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+    End Sub
+
+    ''' <summary>
+    ''' Waits, with the board's thread free to run its timers, until Condition holds there.
+    ''' </summary>
+    Friend Sub WaitFor(Condition As Func(Of Boolean), Optional Seconds As Integer = 30)
+        Dim Deadline = DateTime.Now.AddSeconds(Seconds)
+        Dim Done As Boolean = False
+        Do
+            Thread.Sleep(100)
+            Frm.Invoke(Sub() Done = Condition())
+        Loop Until Done OrElse DateTime.Now > Deadline
+        Assert.True(Done, "Timed out waiting on the board.")
+    End Sub
+
+    ''' <summary>A message box's text, or a dialog's title.</summary>
+    Private Function TextOf(Dialog As Form) As String
+        For Each Field In Dialog.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If Field.FieldType Is GetType(String) AndAlso Field.Name.Contains("text") Then Return CStr(Field.GetValue(Dialog))
+        Next
+        Return Dialog.Text
+    End Function
+
+    ''' <summary>An answer that presses the button whose caption is Caption.</summary>
+    Friend Function Press(Caption As String) As Action(Of Form)
+        Return Sub(Dialog) ButtonOf(Dialog, Caption).PerformClick()
+    End Function
+
+    Friend Function ButtonOf(Parent As Control, Caption As String) As Button
+        For Each Child As Control In Parent.Controls
+            If TypeOf Child Is Button AndAlso Child.Text.Replace("&", "") = Caption Then Return Child
+            Dim Found = ButtonOf(Child, Caption)
+            If Found IsNot Nothing Then Return Found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On method.</summary>
+    Friend Sub Raise(Target As Control, EventName As String, Args As EventArgs)
+        Target.GetType().GetMethod("On" & EventName, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, {Args})
+    End Sub
+
+    Friend Function Cell(Name As String) As PictureBox
+        Return Frm.Controls(Name)
+    End Function
+
+    ''' <summary>
+    ''' Sets up a running game as SetUpNewGame would after the dice, with the two players' kinds and
+    ''' Green (player 0) to move. Given Placed entries such as "12:pb_B2", only those pawns stand on
+    ''' the board and the others are off it. Call on the board's thread.
+    ''' </summary>
+    Friend Sub Position(Kind0 As String, Kind1 As String, ParamArray Placed() As String)
+        Initplayers()
+        PlayerSequence(0).myTypeOfPlayer = Kind0
+        PlayerSequence(1).myTypeOfPlayer = Kind1
+        ResetBoard()
+        GameStage = "Running"
+        If Placed.Length > 0 Then
+            For Each Pawn In Pawns
+                Pawn.MyCurrentLocation.Image = Nothing
+                Pawn.MyCurrentLocation.Tag = ""
+            Next
+            For Inx = 0 To Pawns.Length - 1
+                Pawns(Inx).MyCurrentLocation = Frm.WasteBin
+            Next
+            For Each Entry In Placed
+                Dim Inx = CInt(Entry.Split(":"c)(0))
+                Pawns(Inx).MyCurrentLocation = Cell(Entry.Split(":"c)(1))
+                Pawns(Inx).MyCurrentLocation.Tag = Pawns(Inx).MyBaseLocation.Name
+                Pawns(Inx).MyCurrentLocation.Image = If(Pawns(Inx).MyColor = "Green", Art.pb_green.Image, Art.pb_yellow.Image)
+            Next
+        End If
+        GetPossibleMoves(PlayerSequence(CurrentPlayer).myColor)
+    End Sub
+
+    ''' <summary>Plays a drop of the pawn on From onto To, as the board's DragDrop handlers do.</summary>
+    Friend Sub Drop(From As String, [To] As String)
+        Raise(Cell([To]), "DragDrop", New DragEventArgs(New DataObject(Cell(From)), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+    End Sub
+End Module
