@@ -38,7 +38,12 @@ Friend Module Board
             If Not Opened.WaitOne(60000) Then Throw New TimeoutException("The board did not open.")
         End If
         Dim Failure As Exception = Nothing
-        Frm.Invoke(Sub()
+        Dim Busy As Boolean
+        Do
+            If Busy Then Thread.Sleep(100)
+            Frm.Invoke(Sub()
+                       Busy = Playing()
+                       If Busy Then Return
                        Messages.Clear()
                        Dim Handled As New List(Of Form)
                        Dim Answered As Integer = 0
@@ -68,20 +73,35 @@ Friend Module Board
                            Ticker.Dispose()
                        End Try
                    End Sub)
+        Loop While Busy
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
     ''' <summary>
-    ''' Waits, with the board's thread free to run its timers, until Condition holds there.
+    ''' Waits, with the board's thread free to run its timers, until Condition holds there; with Idle,
+    ''' also until the program has finished what it was doing.
     ''' </summary>
-    Friend Sub WaitFor(Condition As Func(Of Boolean), Optional Seconds As Integer = 30)
+    Friend Sub WaitFor(Condition As Func(Of Boolean), Optional Idle As Boolean = True, Optional Seconds As Integer = 30)
         Dim Deadline = DateTime.Now.AddSeconds(Seconds)
         Dim Done As Boolean = False
         Do
             Thread.Sleep(100)
-            Frm.Invoke(Sub() Done = Condition())
+            Frm.Invoke(Sub() Done = (Not Idle OrElse Not Playing()) AndAlso Condition())
         Loop Until Done OrElse DateTime.Now > Deadline
         Assert.True(Done, "Timed out waiting on the board.")
+    End Sub
+
+    ''' <summary>
+    ''' True while the program is in the middle of play (its own DoEvents hands the thread to others
+    ''' between the steps of a move or a throw), when a test must not start anything.
+    ''' </summary>
+    Private Function Playing() As Boolean
+        Return New StackTrace().GetFrames().Any(Function(Frame) Frame.GetMethod().Name = "DoEvents")
+    End Function
+
+    ''' <summary>Acts at once, in the middle of play, as a click during a move does.</summary>
+    Friend Sub Interrupt(Act As Action)
+        Frm.Invoke(Act)
     End Sub
 
     ''' <summary>A message box's text, or a dialog's title.</summary>

@@ -1,7 +1,23 @@
+Imports System.ComponentModel
+Imports System.Data.SQLite
+
 ''' <summary>
 ''' One test a job of the program, each through the handler or routine that the user's action reaches.
 ''' </summary>
 Public Class JobTests
+
+    Private Shared ReadOnly LeftButton As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+
+    Private Shared Function Rows(Table As String, GameId As Integer) As Integer
+        Using Db As New SQLiteConnection("Data Source=Surakarta.db")
+            Db.Open()
+            Using Cmd = Db.CreateCommand()
+                Cmd.CommandText = "select count(*) from " & Table & " where " & If(Table = "SaveGames", "ID", "GME_ID") & " = @Id"
+                Cmd.Parameters.AddWithValue("@Id", GameId)
+                Return CInt(Cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
 
     <Fact>
     Public Sub Start_OpensTheBoardWithPlayersPawnsAndNeighbours()
@@ -11,6 +27,26 @@ Public Class JobTests
                 Assert.Same(Frm.pb_F6, Pawns(23).MyBaseLocation)
                 Assert.Equal(HumanOpponent, PlayerSequence(1).myTypeOfPlayer)
                 Assert.Equal(Surakarta.My.MySettings.Default.Hint = "1", Frm.chk_hint.Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThrowTheDice_HigherTotalStartsAndTheComputerThrowsByItself()
+        Run(Sub()
+                Initplayers()
+                PlayerSequence(1).myTypeOfPlayer = ComputerOpponent
+                GameStage = "Idle"
+                SetUpNewGame()
+                Assert.Equal("Player1 throw the dice.", Art.txt_info.Text)
+            End Sub)
+        For Throws = 1 To 10
+            Run(Sub() Raise(Art.pb_cast, "Click", EventArgs.Empty))
+            WaitFor(Function() GameStage = "Running" OrElse Art.txt_info.Text.StartsWith("Both players threw"))
+            If GameStage = "Running" Then Exit For
+        Next
+        Run(Sub()
+                Dim Starter = If(MoveHistory Is Nothing, CurrentPlayer, MoveHistory(0).PlayerInx)
+                Assert.True(PlayerSequence(Starter).DobbelstenenTotaal > PlayerSequence(1 - Starter).DobbelstenenTotaal)
             End Sub)
     End Sub
 
@@ -28,6 +64,129 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Capture_TravelsTheLoopAndSendsTheVictimToTheWasteBin()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent, "12:pb_B2", "0:pb_E2", "1:pb_A6")
+                Drop("pb_B2", "pb_E2")
+                Assert.Same(Frm.WasteBin, Pawns(0).MyCurrentLocation)
+                Assert.Same(Frm.pb_E2, Pawns(12).MyCurrentLocation)
+                Assert.Equal("pb_E1", Frm.pb_E2.Tag)
+                Assert.Equal(0, KilledPawns(KilledPawnInx).PawnInx)
+                Assert.Equal(1, MoveHistory(MoveHistoryInx).KillCount)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComputerOpponent_PlaysItsCaptureAfterTheHumanMoves()
+        Run(Sub()
+                Position(HumanOpponent, ComputerOpponent, "12:pb_F1", "13:pb_E2", "0:pb_B2")
+                Drop("pb_F1", "pb_F2")
+                Assert.Same(Frm.WasteBin, Pawns(13).MyCurrentLocation)
+                Assert.Same(Frm.pb_E2, Pawns(0).MyCurrentLocation)
+                Assert.Equal("Move 1 - B2 to E2", Frm.yellow_moves.Text)
+                Assert.Equal(0, CurrentPlayer)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Hints_MarkDestinationsAndTheChoiceIsSavedAtClose()
+        Dim Settings = Surakarta.My.MySettings.Default
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Frm.chk_hint.Checked = True
+                Raise(Frm.pb_E1, "MouseDown", LeftButton)
+                Assert.Same(Art.pb_pointer.Image, Frm.pb_D1.Image)
+                Raise(Frm.pb_E1, "MouseUp", LeftButton)
+                Assert.Null(Frm.pb_D1.Image)
+                Raise(Frm, "Closing", New CancelEventArgs())
+                Settings.Hint = "0"
+                Settings.Reload()
+                Assert.Equal("1", Settings.Hint)
+                Frm.chk_hint.Checked = False
+                Raise(Frm, "Closing", New CancelEventArgs())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OfferADraw_AcceptedEndsTheGameDeniedGoesOn()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Frm.txt_info.Text = ""
+                Raise(Frm.draw, "Click", EventArgs.Empty)
+                Assert.Equal("", Frm.txt_info.Text)
+            End Sub, Press("No"), Press("OK"))
+        Assert.Equal("Draw has been denied, the Game continues.", Messages(1))
+        Run(Sub()
+                Raise(Frm.draw, "Click", EventArgs.Empty)
+                Assert.Equal("Game ended in draw.", Frm.txt_info.Text)
+                Assert.Same(Art.pb_grey_75.Image, Frm.pctCurrPlayer.Image)
+            End Sub, Press("Yes"))
+    End Sub
+
+
+    <Fact>
+    Public Sub Surrender_NamesTheOtherPlayerTheWinner()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Raise(Frm.yield, "Click", EventArgs.Empty)
+                Assert.Equal("Player1 has surrendered." & vbCrLf & "Player2 has won.", Frm.txt_info.Text)
+                Assert.True(Frm.crown.Visible)
+            End Sub, Press("Yes"))
+    End Sub
+
+    <Fact>
+    Public Sub GameEnd_DeclaresTheOtherSideTheWinnerWhenASideCannotMove()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent, "12:pb_F6", "13:pb_A2", "14:pb_B1", "15:pb_B2", "0:pb_A1")
+                Drop("pb_F6", "pb_F5")
+                Assert.True(Frm.crown.Visible)
+                Assert.Equal("Idle", GameStage)
+            End Sub, Press("OK"))
+        Assert.Equal("Player2 has no more playable pieces." & vbNewLine & "Player1 wins the game.", Messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub Autoplay_ComputersPlayOnUntilAClickStopsTheGame()
+        Run(Sub()
+                Initplayers()
+                PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
+                PlayerSequence(1).myTypeOfPlayer = ComputerOpponent
+                GameStage = "Idle"
+                SetUpNewGame()
+            End Sub)
+        WaitFor(Function() MoveHistoryInx >= 1, Idle:=False)
+        Interrupt(Sub()
+                      Assert.True(Frm.autoplay.Visible)
+                      Raise(Frm.autoplay, "Click", EventArgs.Empty)
+                  End Sub)
+        WaitFor(Function() Frm.txt_info.Text = "Game broken off by user...")
+        Dim Moves = MoveHistoryInx
+        Threading.Thread.Sleep(1000)
+        Run(Sub() Assert.Equal(Moves, MoveHistoryInx))
+    End Sub
+
+    <Fact>
+    Public Sub SaveGame_WritesTheGameUnderTheNextId()
+        Dim Id As Integer
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Drop("pb_E1", "pb_D1")
+                Frm.ToolStripMenuItem4.PerformClick()
+            End Sub,
+            Sub(Dialog)
+                Dim Save = DirectCast(Dialog, SaveGame)
+                Id = CInt(Save.txt_game_id.Text)
+                Save.txt_description.Text = "after one move"
+                Save.btn_save.PerformClick()
+                Save.btn_exit.PerformClick()
+            End Sub)
+        Assert.Equal(1, Rows("SaveGames", Id))
+        Assert.Equal(2, Rows("Player", Id))
+        Assert.Equal(24, Rows("Pawns", Id))
+        Assert.Equal(1, Rows("MoveHistory", Id))
+    End Sub
+
+    <Fact>
     Public Sub CellInformation_ShowsThePawnAndItsRoutes()
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent)
@@ -35,5 +194,15 @@ Public Class JobTests
             End Sub, Press("OK"))
         Assert.Contains("Location Clicked :pb_E2", Messages(0))
         Assert.Contains("Destinations : pb_D1,pb_D2,pb_D3", Messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub Exit_AsksToConfirmWhileAGameRuns()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Frm.ExitGameToolStripMenuItem.PerformClick()
+                Assert.Equal("Running", GameStage)
+            End Sub, Press("Cancel"))
+        Assert.Equal(" Please confirm to Stop and Exit this game.", Messages(0))
     End Sub
 End Class
