@@ -422,6 +422,7 @@ Partial Public Class MainFrm
             ' same way. DoBoardDragDrop must therefore cope with a missing e when called from
             ' here.
             DoBoardDragDrop(dropSender, Nothing, src, dest)
+            MoveIndex = -1
         End If
     End Sub
 
