@@ -1,7 +1,32 @@
+Imports System.Data.SQLite
 Imports System.Reflection
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>All tests share the one board, and it is closed after the last.</summary>
+<CollectionDefinition("Board")>
+Public Class BoardCollection
+    Implements ICollectionFixture(Of BoardCollection), IDisposable
+
+    ''' <summary>
+    ''' Disposes the dialogs the board owns while their images still live; left to the finalizers at
+    ''' exit, each would lay out the board again on images already freed.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Frm Is Nothing Then Return
+        Frm.Invoke(Sub()
+                       Dim Forms = Surakarta.My.MyProject.Forms
+                       For Each Field In Forms.GetType().GetFields()
+                           Dim Dialog = TryCast(Field.GetValue(Forms), Form)
+                           If Dialog IsNot Nothing AndAlso Dialog IsNot Frm AndAlso Dialog IsNot Art Then Dialog.Dispose()
+                       Next
+                       For Each Owned In Frm.OwnedForms
+                           Owned.Dispose()
+                       Next
+                   End Sub)
+    End Sub
+End Class
 
 ''' <summary>
 ''' Runs the program's board, MainFrm's default instance, on a thread of its own with a message loop,
@@ -57,7 +82,8 @@ Friend Module Board
                                    If Dialog.GetType().Name = "MessageBoxForm" Then Messages.Add(Text)
                                    If Answered < Answers.Length Then
                                        Answered += 1
-                                       Answers(Answered - 1)(Dialog)
+                                       ' Answered after this tick, so that a box the answer opens is seen by the next.
+                                       Dialog.BeginInvoke(Answers(Answered - 1), Dialog)
                                    Else
                                        If Failure Is Nothing Then Failure = New Exception("Unexpected dialog: " & Text)
                                        Dialog.Close()
@@ -130,6 +156,20 @@ Friend Module Board
     Friend Sub Raise(Target As Control, EventName As String, Args As EventArgs)
         Target.GetType().GetMethod("On" & EventName, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, {Args})
     End Sub
+
+    ''' <summary>The first value that Query gives on the program's database, with @p0, @p1 ... bound to Values.</summary>
+    Friend Function Scalar(Query As String, ParamArray Values() As Object) As Object
+        Using Db As New SQLiteConnection("Data Source=Surakarta.db")
+            Db.Open()
+            Using Cmd = Db.CreateCommand()
+                Cmd.CommandText = Query
+                For Inx = 0 To Values.Length - 1
+                    Cmd.Parameters.AddWithValue("@p" & Inx, Values(Inx))
+                Next
+                Return Cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
 
     Friend Function Cell(Name As String) As PictureBox
         Return Frm.Controls(Name)

@@ -1,22 +1,15 @@
 Imports System.ComponentModel
-Imports System.Data.SQLite
 
 ''' <summary>
 ''' One test a job of the program, each through the handler or routine that the user's action reaches.
 ''' </summary>
+<Collection("Board")>
 Public Class JobTests
 
     Private Shared ReadOnly LeftButton As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
 
     Private Shared Function Rows(Table As String, GameId As Integer) As Integer
-        Using Db As New SQLiteConnection("Data Source=Surakarta.db")
-            Db.Open()
-            Using Cmd = Db.CreateCommand()
-                Cmd.CommandText = "select count(*) from " & Table & " where " & If(Table = "SaveGames", "ID", "GME_ID") & " = @Id"
-                Cmd.Parameters.AddWithValue("@Id", GameId)
-                Return CInt(Cmd.ExecuteScalar())
-            End Using
-        End Using
+        Return CInt(Scalar("select count(*) from " & Table & " where " & If(Table = "SaveGames", "ID", "GME_ID") & " = @p0", GameId))
     End Function
 
     <Fact>
@@ -204,5 +197,79 @@ Public Class JobTests
                 Assert.Equal("Running", GameStage)
             End Sub, Press("Cancel"))
         Assert.Equal(" Please confirm to Stop and Exit this game.", Messages(0))
+    End Sub
+    <Fact>
+    Public Sub NewGame_CancelKeepsTheBoardOkSetsThePlayersAndResets()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Drop("pb_E1", "pb_D1")
+                Raise(Frm.new_game, "Click", EventArgs.Empty)
+                Assert.Same(Frm.pb_D1, Pawns(12).MyCurrentLocation)
+            End Sub, Press("Yes"), Press("Cancel"))
+        Run(Sub() Raise(Frm.new_game, "Click", EventArgs.Empty),
+            Press("Yes"),
+            Sub(Dialog)
+                Dim Choose = DirectCast(Dialog, ChoosePlayers)
+                Choose.txt_player1.Text = "Ann"
+                Choose.cmb_color1.SelectedItem = "Yellow"
+                Choose.txt_player2.Text = "Hal"
+                Choose.cmb_type2.SelectedItem = ComputerOpponent
+                Choose.btn_ok.PerformClick()
+            End Sub)
+        Run(Sub()
+                Assert.Equal("Yellow", PlayerSequence(0).myColor)
+                Assert.Equal("Green", PlayerSequence(1).myColor)
+                Assert.Equal(ComputerOpponent, PlayerSequence(1).myTypeOfPlayer)
+                Assert.Equal("pb_E1", Frm.pb_E1.Tag)
+                Assert.Equal("", Frm.pb_D1.Tag)
+                Assert.Equal("Ann throw the dice.", Art.txt_info.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MoveList_PlaysTheChosenMoveAndCancelPlaysNone()
+        Dim Listed As Integer
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Raise(Frm.move_options, "Click", EventArgs.Empty)
+                Assert.Null(MoveHistory)
+            End Sub, Press("Cancel"))
+        Dim Chosen As PossibleMovesRecord = Nothing
+        Run(Sub()
+                Chosen = PossibleMoves(2)
+                Raise(Frm.move_options, "Click", EventArgs.Empty)
+                Assert.Equal(PossibleMoves.Length, Listed)
+            End Sub,
+            Sub(Dialog)
+                Dim Moves = DirectCast(Dialog, MovesFrm)
+                Listed = Moves.lst_moves.Items.Count
+                Moves.lst_moves.SelectedIndex = 2
+                Moves.btn_ok.PerformClick()
+            End Sub)
+        Run(Sub()
+                Assert.Same(Chosen.Destination, Pawns(Chosen.PawnID).MyCurrentLocation)
+                Assert.Equal(1, CurrentPlayer)
+                Assert.Equal(-1, MoveIndex)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutFinkel_OpensItsDialog()
+        Dim Shown As Form = Nothing
+        Run(Sub() Frm.ToolStripMenuItem3.PerformClick(), Sub(Dialog)
+                                                             Shown = Dialog
+                                                             Press("OK")(Dialog)
+                                                         End Sub)
+        Assert.IsType(Of Finkel)(Shown)
+    End Sub
+
+    <Fact>
+    Public Sub AboutSurakarta_OpensItsDialog()
+        Dim Shown As Form = Nothing
+        Run(Sub() Frm.AboutAgonTheQueensGuardsToolStripMenuItem.PerformClick(), Sub(Dialog)
+                                                                                    Shown = Dialog
+                                                                                    Press("OK")(Dialog)
+                                                                                End Sub)
+        Assert.IsType(Of frmAbout)(Shown)
     End Sub
 End Class
