@@ -76,7 +76,7 @@ Module SQL
         End Try
     End Function
 
-    Friend Function RemoveSaveGame(ByVal SQLCmd As String) As Boolean
+    Friend Function RemoveSaveGame(ByVal SQLCmd As String, Optional ByVal GameId As Integer = -1) As Boolean
 
         ' kan IN ALLE Gevallen worden gebruikt
         RemoveSaveGame = False
@@ -88,6 +88,7 @@ Module SQL
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = SQLCmd
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             Cmd.ExecuteNonQuery()
             Cmd.Dispose()
             dummy = True
@@ -103,7 +104,7 @@ Module SQL
     ''' Fills Pawns by the INX column, so Pawns must already be sized to hold every INX in the
     ''' result. Returns True only when at least one row with a non-null first column was read.
     ''' </summary>
-    Friend Function Get_Pawns(ByVal MySQL) As Boolean
+    Friend Function Get_Pawns(ByVal MySQL As String, Optional ByVal GameId As Integer = -1) As Boolean
 
         Dim Succes As Boolean = False
         Dim INX As Integer
@@ -111,6 +112,7 @@ Module SQL
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = MySQL
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             Dim R As SQLiteDataReader = Cmd.ExecuteReader()
 
             While R.Read()
@@ -143,7 +145,7 @@ Module SQL
         Get_Pawns = Succes
     End Function
 
-    Friend Function Get_MoveHistory(ByVal MySQL) As Boolean
+    Friend Function Get_MoveHistory(ByVal MySQL As String, Optional ByVal GameId As Integer = -1) As Boolean
         Dim Succes As Boolean = False
         Dim INX As Integer
         Dim MySource As PictureBox = Nothing
@@ -154,6 +156,7 @@ Module SQL
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = MySQL
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             ' Dropped first so a load never mixes with the history in memory. If the query returns
             ' no rows, MoveHistory stays Nothing.
             If IsNothing(MoveHistory) = False Then MoveHistory = Nothing
@@ -207,7 +210,7 @@ Module SQL
 
     End Function
 
-    Friend Function Get_KilledPawns(ByVal MySQL) As Boolean
+    Friend Function Get_KilledPawns(ByVal MySQL As String, Optional ByVal GameId As Integer = -1) As Boolean
 
         Dim Succes As Boolean = False
         Dim INX As Integer
@@ -218,6 +221,7 @@ Module SQL
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = MySQL
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             If IsNothing(KilledPawns) = False Then KilledPawns = Nothing
             Dim R As SQLiteDataReader = Cmd.ExecuteReader()
 
@@ -264,7 +268,7 @@ Module SQL
     ''' PlayerSequence must already have a slot for every INX in the result. Rows are placed by INX,
     ''' not by the order they are read.
     ''' </summary>
-    Friend Function Get_player(ByVal MySQL As String) As Boolean
+    Friend Function Get_player(ByVal MySQL As String, Optional ByVal GameId As Integer = -1) As Boolean
 
         Dim Succes As Boolean = False
         Dim INX As Integer
@@ -272,6 +276,7 @@ Module SQL
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = MySQL
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             Dim R As SQLiteDataReader = Cmd.ExecuteReader()
 
             While R.Read()
@@ -303,11 +308,12 @@ Module SQL
     ''' null first column is found, the slot keeps whatever it held before, so callers must check
     ''' Succes rather than the returned record.
     ''' </summary>
-    Friend Function Get_SaveGames(ByVal MySQL As String, ByRef Succes As Boolean) As SavegamesRecord
+    Friend Function Get_SaveGames(ByVal MySQL As String, ByRef Succes As Boolean, Optional ByVal GameId As Integer = -1) As SavegamesRecord
         Try
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = MySQL
+            If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             Dim R As SQLiteDataReader = Cmd.ExecuteReader()
             R.Read()
 
