@@ -183,6 +183,7 @@ Module Init
         If Not (MoveHistory Is Nothing) Then
             MoveHistory = Nothing
         End If
+        KilledPawns = Nothing
 
 
         RollBackPossible = False

@@ -1,3 +1,117 @@
+''' <summary>
+''' Dialog that lists the moves made, newest first, and takes back the chosen move and every move
+''' after it. Cancel (btn_cancel, DialogResult Cancel) takes back nothing.
+''' </summary>
 Public Class Rollback
 
+    Private Sub Rollback_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+        ' A closed dialog is only hidden, so the list is filled again each time it is shown.
+        If Not Me.Visible Then Exit Sub
+        lv.Items.Clear()
+        If MoveHistory Is Nothing Then Exit Sub
+        For MoveInx = MoveHistory.Length - 1 To 0 Step -1
+            Dim Item As ListViewItem = lv.Items.Add(PlayerSequence(MoveHistory(MoveInx).PlayerInx).myAlias)
+            Item.SubItems.Add(CStr(MoveHistory(MoveInx).MoveNumber))
+            Item.SubItems.Add(Strings.Right(MoveHistory(MoveInx).Source.Name, 2))
+            Item.SubItems.Add(Strings.Right(MoveHistory(MoveInx).Destination.Name, 2))
+            Item.SubItems.Add(CStr(MoveHistory(MoveInx).KillCount))
+            Item.Tag = MoveInx
+        Next
+        lv.Items(0).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' Puts pawn PawnInx on Cell: image by colour, the base cell's name as Tag, and its location.
+    ''' </summary>
+    Private Sub PutPawn(PawnInx As Integer, Cell As PictureBox)
+        Select Case Pawns(PawnInx).MyColor
+            Case "Green" : Cell.Image = graphics.pb_green.Image
+            Case "Yellow" : Cell.Image = graphics.pb_yellow.Image
+        End Select
+        Cell.Tag = Pawns(PawnInx).MyBaseLocation.Name
+        Pawns(PawnInx).MyCurrentLocation = Cell
+    End Sub
+
+    Private Sub btn_ok_Click(sender As Object, e As EventArgs) Handles btn_ok.Click
+        If lv.SelectedItems.Count = 0 Then Exit Sub
+        Dim FirstInx As Integer = CInt(lv.SelectedItems(0).Tag)
+        Dim LastKill As Integer
+        Dim MoveText As String
+
+        ' The player of the earliest move taken back is to move afterwards.
+        CurrentPlayer = MoveHistory(FirstInx).PlayerInx
+
+        For MoveInx = MoveHistory.Length - 1 To FirstInx Step -1
+            ' The destination is cleared first, because a capture's KillingField is that same cell.
+            MoveHistory(MoveInx).Destination.Image = Nothing
+            MoveHistory(MoveInx).Destination.Tag = ""
+            PutPawn(MoveHistory(MoveInx).PawnInx, MoveHistory(MoveInx).Source)
+            Select Case Pawns(MoveHistory(MoveInx).PawnInx).MyColor
+                Case "Green" : GreenMoveCount = GreenMoveCount - 1
+                Case "Yellow" : YellowMoveCount = YellowMoveCount - 1
+            End Select
+
+            ' StrikePawn appends, so the captures of the newest move are the last entries.
+            Do While KilledPawns IsNot Nothing
+                LastKill = KilledPawns.Length - 1
+                If KilledPawns(LastKill).MoveInx <> MoveInx Then Exit Do
+                PutPawn(KilledPawns(LastKill).PawnInx, KilledPawns(LastKill).KillingField)
+                If LastKill = 0 Then
+                    KilledPawns = Nothing
+                Else
+                    ReDim Preserve KilledPawns(LastKill - 1)
+                End If
+                KilledPawnInx = LastKill - 1
+            Loop
+
+            If MoveInx = 0 Then
+                MoveHistory = Nothing
+            Else
+                ReDim Preserve MoveHistory(MoveInx - 1)
+            End If
+            MoveHistoryInx = MoveInx - 1
+        Next
+
+        ' The move texts show the last remaining move of each colour.
+        MainFrm.green_moves.Text = ""
+        MainFrm.yellow_moves.Text = ""
+        If MoveHistory IsNot Nothing Then
+            For Each Entry In MoveHistory
+                MoveText = "Move " & Entry.MoveNumber & " - " & Strings.Right(Entry.Source.Name, 2) & " to " & Strings.Right(Entry.Destination.Name, 2)
+                Select Case Pawns(Entry.PawnInx).MyColor
+                    Case "Green" : MainFrm.green_moves.Text = MoveText
+                    Case "Yellow" : MainFrm.yellow_moves.Text = MoveText
+                End Select
+            Next
+        End If
+
+        RollBackPossible = MoveHistory IsNot Nothing
+        FirstMoveMade = RollBackPossible
+        If RollBackPossible Then
+            MainFrm.undo.Image = graphics.pb_rollback_active.Image
+        Else
+            MainFrm.undo.Image = graphics.pb_rollback_inactive.Image
+        End If
+
+        ' A game that had ended runs again.
+        GameStage = "Running"
+        MainFrm.crown.Visible = False
+
+        Select Case PlayerSequence(CurrentPlayer).myColor
+            Case "Green" : MainFrm.pctCurrPlayer.Image = graphics.pb_green_75.Image
+            Case "Yellow" : MainFrm.pctCurrPlayer.Image = graphics.pb_yellow_75.Image
+        End Select
+        MainFrm.txt_info.Text = PlayerSequence(CurrentPlayer).myAlias & " make your move."
+        GetPossibleMoves(PlayerSequence(CurrentPlayer).myColor)
+
+        ' Hidden first, so a computer opponent's move is seen on the board. The DialogResult
+        ' ends ShowDialog when this handler returns.
+        Me.DialogResult = DialogResult.OK
+        Me.Hide()
+        If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
+            MainFrm.txt_info.Text = "Computer Opponent calculates best move..."
+            Application.DoEvents()
+            DoBestMove()
+        End If
+    End Sub
 End Class
