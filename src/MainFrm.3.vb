@@ -508,8 +508,13 @@ Partial Public Class MainFrm
         Try
             ' Check if the PDF file exists
             If File.Exists(Path.Combine(My.Application.Info.DirectoryPath, "Surakarta.pdf")) Then
-                ' Open the PDF file with the default PDF viewer
-                Process.Start("Surakarta.pdf")
+                ' Open the PDF file with the default PDF viewer. Mono on Linux does not hand a
+                ' document to its viewer by itself, so there xdg-open is asked to.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    Process.Start("xdg-open", "Surakarta.pdf")
+                Else
+                    Process.Start("Surakarta.pdf")
+                End If
             Else
                 MsgBox("PDF file not found", MsgBoxStyle.Information, "The game says:")
             End If

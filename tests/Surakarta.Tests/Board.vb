@@ -171,6 +171,27 @@ Friend Module Board
         End Using
     End Function
 
+    ''' <summary>
+    ''' Writes a program Name into a folder of its own that only notes its arguments in the returned
+    ''' file, for a test that ends where the program hands a file to another program.
+    ''' </summary>
+    Friend Function Recorder(Name As String, ByRef Folder As String) As String
+        Folder = IO.Path.Combine(IO.Path.GetTempPath(), "surakarta-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        Dim Notes = IO.Path.Combine(Folder, "arguments")
+        Dim Program = IO.Path.Combine(Folder, Name)
+        IO.File.WriteAllText(Program, "#!/bin/sh" & vbLf & "echo ""$@"" > '" & Notes & "'" & vbLf)
+        Process.Start("chmod", "+x " & Program).WaitForExit()
+        Return Notes
+    End Function
+
+    ''' <summary>Selects the one row Index of a dialog's list.</summary>
+    Friend Sub Choose(List As ListView, Index As Integer)
+        For Each Item As ListViewItem In List.Items
+            Item.Selected = (Item.Index = Index)
+        Next
+    End Sub
+
     Friend Function Cell(Name As String) As PictureBox
         Return Frm.Controls(Name)
     End Function

@@ -272,4 +272,133 @@ Public Class JobTests
                                                                                 End Sub)
         Assert.IsType(Of frmAbout)(Shown)
     End Sub
+
+    ''' <summary>An answer that saves the game under Description and notes its id.</summary>
+    Private Shared Function SaveAs(Description As String, Ids As List(Of Integer)) As Action(Of Form)
+        Return Sub(Dialog)
+                   Dim Save = DirectCast(Dialog, SaveGame)
+                   Ids.Add(CInt(Save.txt_game_id.Text))
+                   Save.txt_description.Text = Description
+                   Save.btn_save.PerformClick()
+                   Save.btn_exit.PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Undo_TakesBackACaptureAndTheMovesAfterIt()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent, "12:pb_B2", "0:pb_E2", "1:pb_A6")
+                Drop("pb_B2", "pb_E2")
+                Drop("pb_A6", "pb_A5")
+                Drop("pb_E2", "pb_E3")
+                Raise(Frm.undo, "Click", EventArgs.Empty)
+            End Sub,
+            Sub(Dialog)
+                Dim Undo = DirectCast(Dialog, Rollback)
+                Choose(Undo.lv, 2)
+                Undo.btn_ok.PerformClick()
+            End Sub)
+        Run(Sub()
+                Assert.Same(Frm.pb_B2, Pawns(12).MyCurrentLocation)
+                Assert.Same(Frm.pb_E2, Pawns(0).MyCurrentLocation)
+                Assert.Equal("pb_A1", Frm.pb_E2.Tag)
+                Assert.Same(Frm.pb_A6, Pawns(1).MyCurrentLocation)
+                Assert.Null(MoveHistory)
+                Assert.Null(KilledPawns)
+                Assert.Equal(0, CurrentPlayer)
+                Assert.Equal("", Frm.green_moves.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadGame_ListsNewestFirstAndPutsTheOlderSaveBack()
+        Dim Ids As New List(Of Integer)
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Drop("pb_E1", "pb_D1")
+                Frm.ToolStripMenuItem4.PerformClick()
+            End Sub, SaveAs("green moved", Ids))
+        Run(Sub()
+                Drop("pb_B1", "pb_C1")
+                Frm.ToolStripMenuItem4.PerformClick()
+            End Sub, SaveAs("yellow moved", Ids))
+        Dim Listed As New List(Of String)
+        Run(Sub()
+                Drop("pb_E2", "pb_D2")
+                Frm.ToolStripMenuItem5.PerformClick()
+            End Sub, Press("Yes"),
+            Sub(Dialog)
+                Dim Load = DirectCast(Dialog, Restoregame)
+                Listed.Add(Load.lv.Items(0).Text)
+                Listed.Add(Load.lv.Items(1).Text)
+                Choose(Load.lv, 1)
+                Load.btn_restore.PerformClick()
+            End Sub)
+        Assert.Equal({CStr(Ids(1)), CStr(Ids(0))}, Listed)
+        Run(Sub()
+                Assert.Same(Frm.pb_D1, Pawns(12).MyCurrentLocation)
+                Assert.Equal("pb_E1", Frm.pb_D1.Tag)
+                Assert.Same(Frm.pb_B1, Pawns(6).MyCurrentLocation)
+                Assert.Same(Frm.pb_E2, Pawns(13).MyCurrentLocation)
+                Assert.Equal("", Frm.pb_D2.Tag)
+                Assert.Equal(1, CurrentPlayer)
+                Assert.Equal(0, MoveHistoryInx)
+                Assert.Equal("Move 1 - E1 to D1", Frm.green_moves.Text)
+                Assert.Equal("", Frm.yellow_moves.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveSavedGame_DeletesItFromEveryTable()
+        Dim Ids As New List(Of Integer)
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent, "12:pb_B2", "0:pb_E2", "1:pb_A6")
+                Drop("pb_B2", "pb_E2")
+                Frm.ToolStripMenuItem4.PerformClick()
+            End Sub, SaveAs("to remove", Ids))
+        Dim Left As New List(Of String)
+        Run(Sub() Frm.ToolStripMenuItem6.PerformClick(),
+            Sub(Dialog)
+                Dim Remove = DirectCast(Dialog, RemoveSaveGames)
+                Choose(Remove.lv, 0)
+                Remove.btn_remove.PerformClick()
+                Left.AddRange(Remove.lv.Items.Cast(Of ListViewItem).Select(Function(Item) Item.Text))
+                Remove.btn_exit.PerformClick()
+            End Sub)
+        Assert.DoesNotContain(CStr(Ids(0)), Left)
+        For Each Table In {"SaveGames", "Player", "Pawns", "MoveHistory", "KilledPawns"}
+            Assert.Equal(0, Rows(Table, Ids(0)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GameRules_HandsRulesChmFromTheProgramsFolderToTheHelpViewer()
+        Dim Folder As String = Nothing
+        Dim Notes = Recorder("viewer", Folder)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", IO.Path.Combine(Folder, "viewer"))
+        Run(Sub() Frm.ToolStripMenuItem2.PerformClick())
+        WaitFor(Function() IO.File.Exists(Notes))
+        Dim Given = IO.File.ReadAllText(Notes).Trim()
+        Assert.EndsWith("Rules.chm", Given)
+        Assert.True(IO.File.Exists(Given))
+    End Sub
+
+    <Fact>
+    Public Sub GamePdf_OpensInTheViewerAndIsMissedWithoutTheFile()
+        Dim Folder As String = Nothing
+        Dim Notes = Recorder("xdg-open", Folder)
+        Dim Paths = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Folder & ":" & Paths)
+        Try
+            Run(Sub() Frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick())
+            WaitFor(Function() IO.File.Exists(Notes))
+            Assert.True(IO.File.Exists(IO.File.ReadAllText(Notes).Trim()))
+            IO.File.Move("Surakarta.pdf", "Surakarta.pdf.away")
+            Run(Sub() Frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick(), Press("OK"))
+            Assert.Equal("PDF file not found", Messages(0))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Paths)
+            If IO.File.Exists("Surakarta.pdf.away") Then IO.File.Move("Surakarta.pdf.away", "Surakarta.pdf")
+        End Try
+    End Sub
 End Class

@@ -116,4 +116,25 @@ Public Class RulesTests
                 Assert.Same(Art.pb_yellow_75.Image, Frm.pctCurrPlayer.Image)
             End Sub, Press("Yes"), Press("Yes"))
     End Sub
+
+    <Fact>
+    Public Sub Rollback_InANewGameBringsBackNoPawnCapturedInTheOldOne()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent, "12:pb_B2", "0:pb_E2", "1:pb_A6")
+                Drop("pb_B2", "pb_E2")
+                Position(HumanOpponent, HumanOpponent)
+                Drop("pb_E1", "pb_D1")
+                Raise(Frm.undo, "Click", EventArgs.Empty)
+            End Sub,
+            Sub(Dialog)
+                Dim Undo = DirectCast(Dialog, Rollback)
+                Choose(Undo.lv, 0)
+                Undo.btn_ok.PerformClick()
+            End Sub)
+        Run(Sub()
+                Assert.Same(Frm.pb_A1, Pawns(0).MyCurrentLocation)
+                Assert.Equal("pb_E2", Frm.pb_E2.Tag)
+                Assert.Same(Frm.pb_E1, Pawns(12).MyCurrentLocation)
+            End Sub)
+    End Sub
 End Class
