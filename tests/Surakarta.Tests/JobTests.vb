@@ -15,6 +15,10 @@ Public Class JobTests
     <Fact>
     Public Sub Start_OpensTheBoardWithPlayersPawnsAndNeighbours()
         Run(Sub()
+                Dim Program As New Surakarta.My.MyApplication()
+                Dim Hidden = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                Program.GetType().GetMethod("OnCreateMainForm", Hidden).Invoke(Program, Nothing)
+                Assert.Same(Frm, Program.GetType().GetProperty("MainForm", Hidden).GetValue(Program))
                 Assert.True(Frm.Visible)
                 Assert.Equal(36, Buren.Count)
                 Assert.Same(Frm.pb_F6, Pawns(23).MyBaseLocation)
