@@ -330,6 +330,39 @@ Module MainMod
 
     End Sub
     ''' <summary>
+    ''' Sets GreenMoveCount, YellowMoveCount and the move texts from the last move of each colour in
+    ''' MoveHistory, as DoBoardDragDrop left them, and FirstMoveMade, RollBackPossible and the undo
+    ''' picture from whether any move is recorded.
+    ''' </summary>
+    Public Sub ShowMoveHistory()
+        Dim MoveText As String
+        GreenMoveCount = 0
+        YellowMoveCount = 0
+        MainFrm.green_moves.Text = ""
+        MainFrm.yellow_moves.Text = ""
+        If MoveHistory IsNot Nothing Then
+            For Each Move In MoveHistory
+                MoveText = "Move " & Move.MoveNumber & " - " & Right(Move.Source.Name, 2) & " to " & Right(Move.Destination.Name, 2)
+                Select Case Pawns(Move.PawnInx).MyColor
+                    Case "Green"
+                        GreenMoveCount = Move.MoveNumber
+                        MainFrm.green_moves.Text = MoveText
+                    Case "Yellow"
+                        YellowMoveCount = Move.MoveNumber
+                        MainFrm.yellow_moves.Text = MoveText
+                End Select
+            Next
+        End If
+
+        RollBackPossible = MoveHistory IsNot Nothing
+        FirstMoveMade = RollBackPossible
+        If RollBackPossible Then
+            MainFrm.undo.Image = graphics.pb_rollback_active.Image
+        Else
+            MainFrm.undo.Image = graphics.pb_rollback_inactive.Image
+        End If
+    End Sub
+    ''' <summary>
     ''' Animates the attacker along its KillRoute by making pb_temp a child of each route cell in
     ''' turn, 30 ms per cell, then removes the victim. KillRoute must be set and must end on
     ''' Bestemming.

@@ -68,31 +68,8 @@ Public Class Restoregame
         ' at 0 itself.
         If MoveHistory Is Nothing Then MoveHistoryInx = -1 Else MoveHistoryInx = MoveHistory.Length - 1
         If KilledPawns Is Nothing Then KilledPawnInx = 0 Else KilledPawnInx = KilledPawns.Length - 1
-        FirstMoveMade = MoveHistory IsNot Nothing
-        RollBackPossible = FirstMoveMade
-        If FirstMoveMade Then
-            MainFrm.undo.Image = graphics.pb_rollback_active.Image
-        Else
-            MainFrm.undo.Image = graphics.pb_rollback_inactive.Image
-        End If
-
-        ' The counters and texts come from the last move of each colour.
-        GreenMoveCount = 0
-        YellowMoveCount = 0
-        MainFrm.green_moves.Text = ""
-        MainFrm.yellow_moves.Text = ""
-        If MoveHistory IsNot Nothing Then
-            For Each Move As MoveHistoryRecord In MoveHistory
-                Select Case PlayerSequence(Move.PlayerInx).myColor
-                    Case "Green"
-                        GreenMoveCount = Move.MoveNumber
-                        MainFrm.green_moves.Text = "Move " & GreenMoveCount & " - " & Strings.Right(Move.Source.Name, 2) & " to " & Strings.Right(Move.Destination.Name, 2)
-                    Case "Yellow"
-                        YellowMoveCount = Move.MoveNumber
-                        MainFrm.yellow_moves.Text = "Move " & YellowMoveCount & " - " & Strings.Right(Move.Source.Name, 2) & " to " & Strings.Right(Move.Destination.Name, 2)
-                End Select
-            Next Move
-        End If
+        ' Counters, move texts and undo from the loaded history.
+        ShowMoveHistory()
 
         Select Case PlayerSequence(CurrentPlayer).myColor
             Case "Green" : MainFrm.pctCurrPlayer.Image = graphics.pb_green_75.Image

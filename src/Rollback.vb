@@ -36,7 +36,6 @@ Public Class Rollback
         If lv.SelectedItems.Count = 0 Then Exit Sub
         Dim FirstInx As Integer = CInt(lv.SelectedItems(0).Tag)
         Dim LastKill As Integer
-        Dim MoveText As String
 
         ' The player of the earliest move taken back is to move afterwards.
         CurrentPlayer = MoveHistory(FirstInx).PlayerInx
@@ -46,10 +45,6 @@ Public Class Rollback
             MoveHistory(MoveInx).Destination.Image = Nothing
             MoveHistory(MoveInx).Destination.Tag = ""
             PutPawn(MoveHistory(MoveInx).PawnInx, MoveHistory(MoveInx).Source)
-            Select Case Pawns(MoveHistory(MoveInx).PawnInx).MyColor
-                Case "Green" : GreenMoveCount = GreenMoveCount - 1
-                Case "Yellow" : YellowMoveCount = YellowMoveCount - 1
-            End Select
 
             ' StrikePawn appends, so the captures of the newest move are the last entries.
             Do While KilledPawns IsNot Nothing
@@ -72,26 +67,8 @@ Public Class Rollback
             MoveHistoryInx = MoveInx - 1
         Next
 
-        ' The move texts show the last remaining move of each colour.
-        MainFrm.green_moves.Text = ""
-        MainFrm.yellow_moves.Text = ""
-        If MoveHistory IsNot Nothing Then
-            For Each Entry In MoveHistory
-                MoveText = "Move " & Entry.MoveNumber & " - " & Strings.Right(Entry.Source.Name, 2) & " to " & Strings.Right(Entry.Destination.Name, 2)
-                Select Case Pawns(Entry.PawnInx).MyColor
-                    Case "Green" : MainFrm.green_moves.Text = MoveText
-                    Case "Yellow" : MainFrm.yellow_moves.Text = MoveText
-                End Select
-            Next
-        End If
-
-        RollBackPossible = MoveHistory IsNot Nothing
-        FirstMoveMade = RollBackPossible
-        If RollBackPossible Then
-            MainFrm.undo.Image = graphics.pb_rollback_active.Image
-        Else
-            MainFrm.undo.Image = graphics.pb_rollback_inactive.Image
-        End If
+        ' Counters, move texts and undo follow the moves that are left.
+        ShowMoveHistory()
 
         ' A game that had ended runs again.
         GameStage = "Running"
