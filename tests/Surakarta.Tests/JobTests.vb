@@ -37,7 +37,10 @@ Public Class JobTests
                 Assert.Equal("Player1 throw the dice.", Art.txt_info.Text)
             End Sub)
         For Throws = 1 To 10
-            Run(Sub() Raise(Art.pb_cast, "Click", EventArgs.Empty))
+            Run(Sub()
+                    Art.txt_info.Text = ""
+                    Raise(Art.pb_cast, "Click", EventArgs.Empty)
+                End Sub)
             WaitFor(Function() GameStage = "Running" OrElse Art.txt_info.Text.StartsWith("Both players threw"))
             If GameStage = "Running" Then Exit For
         Next
@@ -164,19 +167,13 @@ Public Class JobTests
 
     <Fact>
     Public Sub SaveGame_WritesTheGameUnderTheNextId()
-        Dim Id As Integer
+        Dim Ids As New List(Of Integer)
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent)
                 Drop("pb_E1", "pb_D1")
                 Frm.ToolStripMenuItem4.PerformClick()
-            End Sub,
-            Sub(Dialog)
-                Dim Save = DirectCast(Dialog, SaveGame)
-                Id = CInt(Save.txt_game_id.Text)
-                Save.txt_description.Text = "after one move"
-                Save.btn_save.PerformClick()
-                Save.btn_exit.PerformClick()
-            End Sub)
+            End Sub, SaveAs("after one move", Ids))
+        Dim Id = Ids(0)
         Assert.Equal(1, Rows("SaveGames", Id))
         Assert.Equal(2, Rows("Player", Id))
         Assert.Equal(24, Rows("Pawns", Id))
