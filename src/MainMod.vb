@@ -652,6 +652,7 @@ Module MainMod
                         End Select
                 End Select
             Next
+            MarkedCells = Nothing
         End If
         If focus.Visible = True Then
             focus.Visible = False

@@ -18,6 +18,22 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub Hints_MarksArePutBackOnceAndNotPaintedAgainAtLaterMoves()
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Frm.chk_hint.Checked = True
+                Raise(Frm.pb_E2, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                Drop("pb_E2", "pb_D2")
+                Frm.chk_hint.Checked = False
+                Drop("pb_B1", "pb_C1")
+                Drop("pb_D2", "pb_C2")
+                Drop("pb_B3", "pb_C3")
+                Assert.Equal("", Frm.pb_D2.Tag)
+                Assert.Null(Frm.pb_D2.Image)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Check4Kill_TakesOnlyAfterALoopAndStopsAtAnyPawnBeforeIt()
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent, "12:pb_B2", "13:pb_D2", "0:pb_C2", "1:pb_E2", "2:pb_E1")
