@@ -137,15 +137,14 @@ Partial Public Class MainFrm
             If msgAnswer = MsgBoxResult.Ok OrElse msgAnswer = MsgBoxResult.Yes Then
                 ' The winner is the other seat, and the picture shows the winner's colour. The
                 ' colour test is an exact match on "Yellow".
+                Winner = PlayerSequence(1 - CurrentPlayer).myAlias & " has won."
                 If PlayerSequence(CurrentPlayer).myColor = "Yellow" Then
-                    Winner = PlayerSequence(1 - CurrentPlayer).myAlias & " has won."
                     pctCurrPlayer.Image = graphics.pb_green_75.Image
                     ' The crown is moved to the top of the z-order before it is shown, so
                     ' overlapping board controls do not cover it.
                     crown.BringToFront()
                     crown.Visible = True
                 Else
-                    Winner = PlayerSequence(1 - CurrentPlayer).myAlias & " has won."
                     pctCurrPlayer.Image = graphics.pb_yellow_75.Image
                     crown.BringToFront()
                     crown.Visible = True
