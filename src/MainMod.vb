@@ -330,6 +330,18 @@ Module MainMod
 
     End Sub
     ''' <summary>
+    ''' Puts pawn PawnInx on Cell: image by colour, the base cell's name as Tag, and its location.
+    ''' </summary>
+    Public Sub PutPawn(PawnInx As Integer, Cell As PictureBox)
+        Select Case Pawns(PawnInx).MyColor
+            Case "Green" : Cell.Image = graphics.pb_green.Image
+            Case "Yellow" : Cell.Image = graphics.pb_yellow.Image
+        End Select
+        Cell.Tag = Pawns(PawnInx).MyBaseLocation.Name
+        Pawns(PawnInx).MyCurrentLocation = Cell
+    End Sub
+
+    ''' <summary>
     ''' Sets GreenMoveCount, YellowMoveCount and the move texts from the last move of each colour in
     ''' MoveHistory, as DoBoardDragDrop left them, and FirstMoveMade, RollBackPossible and the undo
     ''' picture from whether any move is recorded.

@@ -50,15 +50,9 @@ Public Class Restoregame
                 Pb.Tag = ""
             End If
         Next Pb
-        For Each Pawn As PawnRecord In Pawns
-            If Pawn.MyCurrentLocation.Name <> "WasteBin" Then
-                Select Case Pawn.MyColor
-                    Case "Yellow" : Pawn.MyCurrentLocation.Image = graphics.pb_yellow.Image
-                    Case "Green" : Pawn.MyCurrentLocation.Image = graphics.pb_green.Image
-                End Select
-                Pawn.MyCurrentLocation.Tag = Pawn.MyBaseLocation.Name
-            End If
-        Next Pawn
+        For PawnInx = 0 To Pawns.Length - 1
+            If Pawns(PawnInx).MyCurrentLocation.Name <> "WasteBin" Then PutPawn(PawnInx, Pawns(PawnInx).MyCurrentLocation)
+        Next
 
         CurrentPlayer = Saved.CURRENT_PLAYER
         GameStage = Saved.GAMESTAGE

@@ -20,18 +20,6 @@ Public Class Rollback
         lv.Items(0).Selected = True
     End Sub
 
-    ''' <summary>
-    ''' Puts pawn PawnInx on Cell: image by colour, the base cell's name as Tag, and its location.
-    ''' </summary>
-    Private Sub PutPawn(PawnInx As Integer, Cell As PictureBox)
-        Select Case Pawns(PawnInx).MyColor
-            Case "Green" : Cell.Image = graphics.pb_green.Image
-            Case "Yellow" : Cell.Image = graphics.pb_yellow.Image
-        End Select
-        Cell.Tag = Pawns(PawnInx).MyBaseLocation.Name
-        Pawns(PawnInx).MyCurrentLocation = Cell
-    End Sub
-
     Private Sub btn_ok_Click(sender As Object, e As EventArgs) Handles btn_ok.Click
         If lv.SelectedItems.Count = 0 Then Exit Sub
         Dim FirstInx As Integer = CInt(lv.SelectedItems(0).Tag)
