@@ -507,13 +507,14 @@ Partial Public Class MainFrm
         ' files, into a message instead of an unhandled exception.
         Try
             ' Check if the PDF file exists
-            If File.Exists(Path.Combine(My.Application.Info.DirectoryPath, "Surakarta.pdf")) Then
+            Dim PdfFile = Path.Combine(My.Application.Info.DirectoryPath, "Surakarta.pdf")
+            If File.Exists(PdfFile) Then
                 ' Open the PDF file with the default PDF viewer. Mono on Linux does not hand a
                 ' document to its viewer by itself, so there xdg-open is asked to.
                 If Environment.OSVersion.Platform = PlatformID.Unix Then
-                    Process.Start("xdg-open", "Surakarta.pdf")
+                    Process.Start("xdg-open", """" & PdfFile & """")
                 Else
-                    Process.Start("Surakarta.pdf")
+                    Process.Start(PdfFile)
                 End If
             Else
                 MsgBox("PDF file not found", MsgBoxStyle.Information, "The game says:")

@@ -33,6 +33,8 @@ Module SQL
                 Restoregame.lv.Items.Add(thisRow)
 
             End While
+            reader.Close()
+            Cmd.Dispose()
             ' With an empty table nothing is selected and the restore button is left as it was.
             If Restoregame.lv.Items.Count >= 1 Then
                 Dim thisRow As New ListViewItem
@@ -83,7 +85,7 @@ Module SQL
         Dim dummy As Boolean = False
         Try
             ' Closes and reopens even an open connection, so the delete runs on a fresh open and
-            ' not on one that may still hold an earlier reader, as Vul_lv leaves its reader open.
+            ' not on one that may still hold an earlier reader.
             If Connect.State = ConnectionState.Open Then Connect.Close()
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
@@ -469,6 +471,7 @@ Module SQL
             R.Dispose()
             R = Nothing
             Connect.Close()
+            Succes = True
         Catch ex As Exception
             Succes = False
             If Debugrun Then WriteLog("[Get_Killroutes] error: " & ex.Message)
@@ -531,7 +534,7 @@ Module SQL
 
         Catch ex As Exception
             MsgBox("[GME_SEQ1_NEXTVAL] error: " & ex.Message, MsgBoxStyle.Exclamation, "The Game says:")
-            GME_SEQ1_NEXTVAL = -1
+            NexTval = -1
         End Try
 
         Return NexTval
@@ -741,8 +744,8 @@ Module SQL
                     " VALUES ("
             For I As Integer = 0 To KilledPawns.Length - 1 Step 1
 
-                MySource = MoveHistory(I).Source.Name
-                MyDestination = MoveHistory(I).Destination.Name
+                MySource = MoveHistory(KilledPawns(I).MoveInx).Source.Name
+                MyDestination = MoveHistory(KilledPawns(I).MoveInx).Destination.Name
 
                 QRYPart2 = CStr(I) & "," &
                         CStr(KilledPawns(I).MoveInx) & "," &
