@@ -192,6 +192,8 @@ Module Init
 
         CurrentPlayer = 0
 
+        ' Hint marks still shown are put back first, while the cells hold what they recorded.
+        DoBoardMouseUp(Nothing, Nothing)
         ' Every PictureBox whose name starts with "pb_" is treated as a board cell and wiped.
         ' Other controls must not use that prefix.
         For Each Pb As PictureBox In MainFrm.Controls.OfType(Of PictureBox)()

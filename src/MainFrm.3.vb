@@ -409,6 +409,7 @@ Partial Public Class MainFrm
             MovesFrm.ShowDialog()
         Else
             MsgBox("No Available Moves")
+            MoveIndex = -1
         End If
         'MoveIndex=-1 means cancelled
         If MoveIndex <> -1 Then

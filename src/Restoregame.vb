@@ -42,6 +42,8 @@ Public Class Restoregame
         SQL.Get_MoveHistory("select * from MoveHistory where GME_ID = @GME_ID order by RecNum", GameId)
         SQL.Get_KilledPawns("select * from KilledPawns where GME_ID = @GME_ID order by RecNum", GameId)
 
+        ' Hint marks still shown are put back first, while the cells hold what they recorded.
+        DoBoardMouseUp(Nothing, Nothing)
         ' Board: every pb_ cell emptied, then each pawn still in play drawn on its cell, the
         ' cell's Tag holding the pawn's base cell as DoBoardDragDrop sets it.
         For Each Pb As PictureBox In MainFrm.Controls.OfType(Of PictureBox)()

@@ -28,6 +28,8 @@ Public Class Rollback
         ' The player of the earliest move taken back is to move afterwards.
         CurrentPlayer = MoveHistory(FirstInx).PlayerInx
 
+        ' Hint marks still shown are put back first, while the cells hold what they recorded.
+        DoBoardMouseUp(Nothing, Nothing)
         For MoveInx = MoveHistory.Length - 1 To FirstInx Step -1
             ' The destination is cleared first, because a capture's KillingField is that same cell.
             MoveHistory(MoveInx).Destination.Image = Nothing

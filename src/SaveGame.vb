@@ -70,6 +70,8 @@ Public Class SaveGame
             Cursor = System.Windows.Forms.Cursors.Default
             MsgBox("Could not save Meta Game Data")
             Call Meld("Cannot continue save without correctly Stored Meta Game data.")
+            btn_exit.Enabled = True
+            btn_cancel.Enabled = True
             Exit Sub
         End If
 

@@ -143,6 +143,14 @@ Friend Module Board
         Return Sub(Dialog) ButtonOf(Dialog, Caption).PerformClick()
     End Function
 
+    ''' <summary>An answer that rolls back from row Index of the Rollback dialog.</summary>
+    Friend Function RollBackFrom(Index As Integer) As Action(Of Form)
+        Return Sub(Dialog)
+                   Choose(DirectCast(Dialog, Rollback).lv, Index)
+                   DirectCast(Dialog, Rollback).btn_ok.PerformClick()
+               End Sub
+    End Function
+
     Friend Function ButtonOf(Parent As Control, Caption As String) As Button
         For Each Child As Control In Parent.Controls
             If TypeOf Child Is Button AndAlso Child.Text.Replace("&", "") = Caption Then Return Child

@@ -178,6 +178,25 @@ Public Class JobTests
         Assert.Equal(2, Rows("Player", Id))
         Assert.Equal(24, Rows("Pawns", Id))
         Assert.Equal(1, Rows("MoveHistory", Id))
+
+        ' A first step that fails, on an id that a save already holds, leaves the dialog closable and
+        ' that save in place.
+        Dim Taken = CInt(Scalar("select ifnull(max(NEXTVAL), 0) + 1 from GME_SEQ1"))
+        Scalar("insert into SaveGames (ID, TIMESTAMP, DESCRIPTION) values (@p0, '2026-01-01 00:00:00', 'already there')", Taken)
+        Dim Closable As Boolean
+        Run(Sub() Frm.ToolStripMenuItem4.PerformClick(),
+            Sub(Dialog)
+                Dim Save = DirectCast(Dialog, SaveGame)
+                Save.txt_description.Text = "over a save already there"
+                Save.btn_save.PerformClick()
+                Closable = Save.btn_exit.Enabled AndAlso Save.btn_cancel.Enabled
+                Save.btn_cancel.PerformClick()
+                ' Where Cancel cannot be pressed, the dialog is closed as Cancel would close it.
+                If Save.Visible Then Save.txt_description.Text = "" : Save.Close()
+            End Sub, Press("OK"), Press("OK"))
+        Assert.True(Closable)
+        Assert.Equal("Could not save Meta Game Data", Messages(1))
+        Assert.Equal("already there", Scalar("select DESCRIPTION from SaveGames where ID = @p0", Taken))
     End Sub
 
     <Fact>
@@ -252,6 +271,14 @@ Public Class JobTests
                 Assert.Equal(1, CurrentPlayer)
                 Assert.Equal(-1, MoveIndex)
             End Sub)
+        ' With no moves to list, an earlier choice left in MoveIndex plays nothing.
+        Run(Sub()
+                PossibleMoves = Nothing
+                MoveIndex = 0
+                Raise(Frm.move_options, "Click", EventArgs.Empty)
+                Assert.Equal(-1, MoveIndex)
+            End Sub, Press("OK"))
+        Assert.Equal("No Available Moves", Messages(0))
     End Sub
 
     <Fact>
@@ -293,12 +320,7 @@ Public Class JobTests
                 Drop("pb_A6", "pb_A5")
                 Drop("pb_E2", "pb_E3")
                 Raise(Frm.undo, "Click", EventArgs.Empty)
-            End Sub,
-            Sub(Dialog)
-                Dim Undo = DirectCast(Dialog, Rollback)
-                Choose(Undo.lv, 2)
-                Undo.btn_ok.PerformClick()
-            End Sub)
+            End Sub, RollBackFrom(2))
         Run(Sub()
                 Assert.Same(Frm.pb_B2, Pawns(12).MyCurrentLocation)
                 Assert.Same(Frm.pb_E2, Pawns(0).MyCurrentLocation)

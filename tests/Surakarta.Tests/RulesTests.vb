@@ -31,6 +31,21 @@ Public Class RulesTests
                 Assert.Equal("", Frm.pb_D2.Tag)
                 Assert.Null(Frm.pb_D2.Image)
             End Sub)
+        ' Marks of a press that ended in no drop, then an undo that puts a pawn on a marked cell.
+        Run(Sub()
+                Position(HumanOpponent, HumanOpponent)
+                Drop("pb_E2", "pb_D2")
+                Drop("pb_B1", "pb_C1")
+                Frm.chk_hint.Checked = True
+                Raise(Frm.pb_E1, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                Frm.chk_hint.Checked = False
+                Raise(Frm.undo, "Click", EventArgs.Empty)
+            End Sub, RollBackFrom(1))
+        Run(Sub()
+                Raise(Frm.pb_C4, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                Assert.Same(Art.pb_green.Image, Frm.pb_E2.Image)
+                Assert.Null(Frm.pb_D1.Image)
+            End Sub)
     End Sub
 
     <Fact>
@@ -141,12 +156,7 @@ Public Class RulesTests
                 Position(HumanOpponent, HumanOpponent)
                 Drop("pb_E1", "pb_D1")
                 Raise(Frm.undo, "Click", EventArgs.Empty)
-            End Sub,
-            Sub(Dialog)
-                Dim Undo = DirectCast(Dialog, Rollback)
-                Choose(Undo.lv, 0)
-                Undo.btn_ok.PerformClick()
-            End Sub)
+            End Sub, RollBackFrom(0))
         Run(Sub()
                 Assert.Same(Frm.pb_A1, Pawns(0).MyCurrentLocation)
                 Assert.Equal("pb_E2", Frm.pb_E2.Tag)
