@@ -1,4 +1,0 @@
-Partial Class MainFrm
-    Inherits System.Windows.Forms.Form
-
-End Class
