@@ -11,17 +11,17 @@ Partial Class MainFrm
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NewGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StopGame = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.SaveCurrentGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LoadPreviousGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RemoveSavedGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GameRulesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProfessorFinkelsSurakartaGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutSurakartaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.pb_C1 = New System.Windows.Forms.PictureBox()
         Me.pb_A3 = New System.Windows.Forms.PictureBox()
         Me.Lobe_Left_Upper_Outside9 = New System.Windows.Forms.PictureBox()
@@ -272,7 +272,7 @@ Partial Class MainFrm
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewGameToolStripMenuItem, Me.StopGame, Me.ToolStripMenuItem1, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripSeparator1, Me.ExitGameToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewGameToolStripMenuItem, Me.StopGame, Me.ToolStripSeparator2, Me.SaveCurrentGameToolStripMenuItem, Me.LoadPreviousGameToolStripMenuItem, Me.RemoveSavedGameToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitGameToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
@@ -290,28 +290,28 @@ Partial Class MainFrm
         Me.StopGame.Size = New System.Drawing.Size(197, 22)
         Me.StopGame.Text = "Stop Currrent Game"
         '
-        'ToolStripMenuItem1
+        'ToolStripSeparator2
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(194, 6)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(194, 6)
         '
-        'ToolStripMenuItem4
+        'SaveCurrentGameToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(197, 22)
-        Me.ToolStripMenuItem4.Text = "Save Current Game ..."
+        Me.SaveCurrentGameToolStripMenuItem.Name = "SaveCurrentGameToolStripMenuItem"
+        Me.SaveCurrentGameToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
+        Me.SaveCurrentGameToolStripMenuItem.Text = "Save Current Game ..."
         '
-        'ToolStripMenuItem5
+        'LoadPreviousGameToolStripMenuItem
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(197, 22)
-        Me.ToolStripMenuItem5.Text = "Load Previous Game ..."
+        Me.LoadPreviousGameToolStripMenuItem.Name = "LoadPreviousGameToolStripMenuItem"
+        Me.LoadPreviousGameToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
+        Me.LoadPreviousGameToolStripMenuItem.Text = "Load Previous Game ..."
         '
-        'ToolStripMenuItem6
+        'RemoveSavedGameToolStripMenuItem
         '
-        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(197, 22)
-        Me.ToolStripMenuItem6.Text = "Remove Saved Game ..."
+        Me.RemoveSavedGameToolStripMenuItem.Name = "RemoveSavedGameToolStripMenuItem"
+        Me.RemoveSavedGameToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
+        Me.RemoveSavedGameToolStripMenuItem.Text = "Remove Saved Game ..."
         '
         'ToolStripSeparator1
         '
@@ -326,34 +326,34 @@ Partial Class MainFrm
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ProfessorFinkelsAgonGameToolStripMenuItem, Me.AboutAgonTheQueensGuardsToolStripMenuItem})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GameRulesToolStripMenuItem, Me.AboutProfessorIrvingFinkelToolStripMenuItem, Me.ProfessorFinkelsSurakartaGameToolStripMenuItem, Me.AboutSurakartaToolStripMenuItem})
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         '
-        'ToolStripMenuItem2
+        'GameRulesToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(295, 22)
-        Me.ToolStripMenuItem2.Text = "Game Rules ..."
+        Me.GameRulesToolStripMenuItem.Name = "GameRulesToolStripMenuItem"
+        Me.GameRulesToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
+        Me.GameRulesToolStripMenuItem.Text = "Game Rules ..."
         '
-        'ToolStripMenuItem3
+        'AboutProfessorIrvingFinkelToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(295, 22)
-        Me.ToolStripMenuItem3.Text = "About Professor Irving Finkel ..."
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Name = "AboutProfessorIrvingFinkelToolStripMenuItem"
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Text = "About Professor Irving Finkel ..."
         '
-        'ProfessorFinkelsAgonGameToolStripMenuItem
+        'ProfessorFinkelsSurakartaGameToolStripMenuItem
         '
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Name = "ProfessorFinkelsAgonGameToolStripMenuItem"
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Text = "Professor Finkel's Surakarta Game (PDF) ..."
+        Me.ProfessorFinkelsSurakartaGameToolStripMenuItem.Name = "ProfessorFinkelsSurakartaGameToolStripMenuItem"
+        Me.ProfessorFinkelsSurakartaGameToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
+        Me.ProfessorFinkelsSurakartaGameToolStripMenuItem.Text = "Professor Finkel's Surakarta Game (PDF) ..."
         '
-        'AboutAgonTheQueensGuardsToolStripMenuItem
+        'AboutSurakartaToolStripMenuItem
         '
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Name = "AboutAgonTheQueensGuardsToolStripMenuItem"
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Text = "About Surakarta ..."
+        Me.AboutSurakartaToolStripMenuItem.Name = "AboutSurakartaToolStripMenuItem"
+        Me.AboutSurakartaToolStripMenuItem.Size = New System.Drawing.Size(295, 22)
+        Me.AboutSurakartaToolStripMenuItem.Text = "About Surakarta ..."
         '
         'pb_C1
         '

@@ -286,7 +286,7 @@ Partial Public Class MainFrm
 
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub SaveCurrentGameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCurrentGameToolStripMenuItem.Click
         If GameStage <> "Running" Then
             'NOTE: One can only save running Games.
             MsgBox("One can only save running Games.", MsgBoxStyle.Information, "Alquerque says:")
@@ -358,7 +358,7 @@ Partial Public Class MainFrm
 
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub LoadPreviousGameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadPreviousGameToolStripMenuItem.Click
         If GameStage = "Running" Then
             Select Case MsgBox("Realy stop current game and restore a previous game?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Game interrupted by user")
                 Case MsgBoxResult.Yes
@@ -376,7 +376,7 @@ Partial Public Class MainFrm
 
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
+    Private Sub RemoveSavedGameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSavedGameToolStripMenuItem.Click
         RemoveSaveGames.ShowDialog()
     End Sub
 
@@ -494,7 +494,7 @@ Partial Public Class MainFrm
     End Sub
 
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub GameRulesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameRulesToolStripMenuItem.Click
 
         ' Rules.chm is looked up in the folder of the program path given as command-line argument
         ' 0, not in the working directory.
@@ -502,7 +502,7 @@ Partial Public Class MainFrm
         Help.ShowHelp(DirectCast(Me, Control), RulesFile)
 
     End Sub
-    Private Sub ProfessorFinkelsAgonGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfessorFinkelsAgonGameToolStripMenuItem.Click
+    Private Sub ProfessorFinkelsSurakartaGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfessorFinkelsSurakartaGameToolStripMenuItem.Click
 
         ' The Try turns failures from Process.Start, such as no program being registered for PDF
         ' files, into a message instead of an unhandled exception.
@@ -527,12 +527,12 @@ Partial Public Class MainFrm
     End Sub
 
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub AboutProfessorIrvingFinkelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutProfessorIrvingFinkelToolStripMenuItem.Click
         Finkel.ShowDialog()
     End Sub
 
 
-    Private Sub AboutAgonTheQueensGuardsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutAgonTheQueensGuardsToolStripMenuItem.Click
+    Private Sub AboutSurakartaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutSurakartaToolStripMenuItem.Click
         frmAbout.ShowDialog()
     End Sub
 

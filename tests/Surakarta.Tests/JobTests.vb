@@ -171,7 +171,7 @@ Public Class JobTests
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent)
                 Drop("pb_E1", "pb_D1")
-                Frm.ToolStripMenuItem4.PerformClick()
+                Frm.SaveCurrentGameToolStripMenuItem.PerformClick()
             End Sub, SaveAs("after one move", Ids))
         Dim Id = Ids(0)
         Assert.Equal(1, Rows("SaveGames", Id))
@@ -184,7 +184,7 @@ Public Class JobTests
         Dim Taken = CInt(Scalar("select ifnull(max(NEXTVAL), 0) + 1 from GME_SEQ1"))
         Scalar("insert into SaveGames (ID, TIMESTAMP, DESCRIPTION) values (@p0, '2026-01-01 00:00:00', 'already there')", Taken)
         Dim Closable As Boolean
-        Run(Sub() Frm.ToolStripMenuItem4.PerformClick(),
+        Run(Sub() Frm.SaveCurrentGameToolStripMenuItem.PerformClick(),
             Sub(Dialog)
                 Dim Save = DirectCast(Dialog, SaveGame)
                 Save.txt_description.Text = "over a save already there"
@@ -284,7 +284,7 @@ Public Class JobTests
     <Fact>
     Public Sub AboutFinkel_OpensItsDialog()
         Dim Shown As Form = Nothing
-        Run(Sub() Frm.ToolStripMenuItem3.PerformClick(), Sub(Dialog)
+        Run(Sub() Frm.AboutProfessorIrvingFinkelToolStripMenuItem.PerformClick(), Sub(Dialog)
                                                              Shown = Dialog
                                                              Press("OK")(Dialog)
                                                          End Sub)
@@ -294,7 +294,7 @@ Public Class JobTests
     <Fact>
     Public Sub AboutSurakarta_OpensItsDialog()
         Dim Shown As Form = Nothing
-        Run(Sub() Frm.AboutAgonTheQueensGuardsToolStripMenuItem.PerformClick(), Sub(Dialog)
+        Run(Sub() Frm.AboutSurakartaToolStripMenuItem.PerformClick(), Sub(Dialog)
                                                                                     Shown = Dialog
                                                                                     Press("OK")(Dialog)
                                                                                 End Sub)
@@ -339,16 +339,16 @@ Public Class JobTests
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent)
                 Drop("pb_E1", "pb_D1")
-                Frm.ToolStripMenuItem4.PerformClick()
+                Frm.SaveCurrentGameToolStripMenuItem.PerformClick()
             End Sub, SaveAs("green moved", Ids))
         Run(Sub()
                 Drop("pb_B1", "pb_C1")
-                Frm.ToolStripMenuItem4.PerformClick()
+                Frm.SaveCurrentGameToolStripMenuItem.PerformClick()
             End Sub, SaveAs("yellow moved", Ids))
         Dim Listed As New List(Of String)
         Run(Sub()
                 Drop("pb_E2", "pb_D2")
-                Frm.ToolStripMenuItem5.PerformClick()
+                Frm.LoadPreviousGameToolStripMenuItem.PerformClick()
             End Sub, Press("Yes"),
             Sub(Dialog)
                 Dim Load = DirectCast(Dialog, Restoregame)
@@ -377,10 +377,10 @@ Public Class JobTests
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent, "12:pb_B2", "0:pb_E2", "1:pb_A6")
                 Drop("pb_B2", "pb_E2")
-                Frm.ToolStripMenuItem4.PerformClick()
+                Frm.SaveCurrentGameToolStripMenuItem.PerformClick()
             End Sub, SaveAs("to remove", Ids))
         Dim Left As New List(Of String)
-        Run(Sub() Frm.ToolStripMenuItem6.PerformClick(),
+        Run(Sub() Frm.RemoveSavedGameToolStripMenuItem.PerformClick(),
             Sub(Dialog)
                 Dim Remove = DirectCast(Dialog, RemoveSaveGames)
                 Choose(Remove.lv, 0)
@@ -399,7 +399,7 @@ Public Class JobTests
         Dim Folder As String = Nothing
         Dim Notes = Recorder("viewer", Folder)
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", IO.Path.Combine(Folder, "viewer"))
-        Run(Sub() Frm.ToolStripMenuItem2.PerformClick())
+        Run(Sub() Frm.GameRulesToolStripMenuItem.PerformClick())
         WaitFor(Function() IO.File.Exists(Notes))
         Dim Given = IO.File.ReadAllText(Notes).Trim()
         Assert.EndsWith("Rules.chm", Given)
@@ -413,11 +413,11 @@ Public Class JobTests
         Dim Paths = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Folder & ":" & Paths)
         Try
-            Run(Sub() Frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick())
+            Run(Sub() Frm.ProfessorFinkelsSurakartaGameToolStripMenuItem.PerformClick())
             WaitFor(Function() IO.File.Exists(Notes))
             Assert.True(IO.File.Exists(IO.File.ReadAllText(Notes).Trim()))
             IO.File.Move("Surakarta.pdf", "Surakarta.pdf.away")
-            Run(Sub() Frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick(), Press("OK"))
+            Run(Sub() Frm.ProfessorFinkelsSurakartaGameToolStripMenuItem.PerformClick(), Press("OK"))
             Assert.Equal("PDF file not found", Messages(0))
         Finally
             Environment.SetEnvironmentVariable("PATH", Paths)

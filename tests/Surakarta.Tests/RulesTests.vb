@@ -111,7 +111,7 @@ Public Class RulesTests
         Dim Id As Integer
         Run(Sub()
                 Position(HumanOpponent, HumanOpponent)
-                Frm.ToolStripMenuItem4.PerformClick()
+                Frm.SaveCurrentGameToolStripMenuItem.PerformClick()
             End Sub,
             Sub(Dialog)
                 Dim Save = DirectCast(Dialog, SaveGame)
