@@ -27,8 +27,8 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_A2_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A2.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_A2_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A2.DragDrop
         ' The drag data carries the PictureBox where the drag began, and it is read back by type.
@@ -64,8 +64,8 @@ Partial Public Class MainFrm
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_A4_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A4.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_A4_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A4.DragDrop
         Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
@@ -93,8 +93,8 @@ Partial Public Class MainFrm
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_A5_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A5.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_A5_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A5.DragDrop
         Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
@@ -123,8 +123,8 @@ Partial Public Class MainFrm
     End Sub
     Private Sub pb_A6_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A6.DragEnter
 
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_A6_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A6.DragDrop
@@ -154,8 +154,8 @@ Partial Public Class MainFrm
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_temp_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_temp.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_temp_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_temp.DragDrop
         Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
@@ -179,8 +179,8 @@ Partial Public Class MainFrm
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_A3_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A3.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_A3_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_A3.DragDrop
         Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
@@ -209,8 +209,8 @@ Partial Public Class MainFrm
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_C1_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_C1.DragEnter
-        Dim TargetSquare As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, TargetSquare)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_C1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles pb_C1.DragDrop
         Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)

@@ -26,10 +26,8 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_D1_DragLeave(sender As Object, e As EventArgs) Handles pb_D1.DragLeave
-        ' The parentheses turn the field into an expression, so it is passed as a temporary. If
-        ' DoBoardDragLeave takes the square ByRef, it still cannot replace pb_D1. sender and pb_D1
-        ' are the same control here, because this handler is bound only to pb_D1.
-        DoBoardDragLeave(sender, e, (pb_D1))
+        ' sender and pb_D1 are the same control here, because this handler is bound only to pb_D1.
+        DoBoardDragLeave(sender, e, pb_D1)
     End Sub
 
     ''' <summary>
@@ -44,22 +42,19 @@ Partial Public Class MainFrm
     ''' DragEnter and DragDrop are only raised on a square whose AllowDrop is True.
     ''' </summary>
     Private Sub pb_D2_DragEnter(sender As Object, e As DragEventArgs) Handles pb_D2.DragEnter
-        ' Here p1 is the square under the cursor, the drop target, and not the dragged piece. In
-        ' the DragDrop handlers the same name holds the source square and the target is p2.
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_D2_DragDrop(sender As Object, e As DragEventArgs) Handles pb_D2.DragDrop
         ' GetData returns Nothing when the drag carries no PictureBox, such as files or text
-        ' dragged in from outside, so p1 can be Nothing. DirectCast passes Nothing through without
-        ' throwing. p1 is the square the piece was dragged from and p2 the square it is dropped
-        ' on.
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        ' dragged in from outside, so SourceSquare can be Nothing. DirectCast passes Nothing
+        ' through without throwing.
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
         ' DirectCast throws InvalidCastException if sender is not a PictureBox. That cannot happen
         ' while this handler is bound only to a PictureBox field.
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_D2_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_D2.MouseMove
@@ -80,7 +75,7 @@ Partial Public Class MainFrm
     ''' DoBoardDragLeave is the only signal a hovered square receives when no drop follows.
     ''' </summary>
     Private Sub pb_D2_DragLeave(sender As Object, e As EventArgs) Handles pb_D2.DragLeave
-        DoBoardDragLeave(sender, e, (pb_D2))
+        DoBoardDragLeave(sender, e, pb_D2)
     End Sub
 
     Private Sub pb_D4_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_D4.MouseUp
@@ -89,15 +84,13 @@ Partial Public Class MainFrm
     Private Sub pb_D4_DragEnter(sender As Object, e As DragEventArgs) Handles pb_D4.DragEnter
         ' The sender is passed both as sender and as the target square, so both arguments always
         ' refer to the same control.
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_D4_DragDrop(sender As Object, e As DragEventArgs) Handles pb_D4.DragDrop
-        ' Same source and target split as the other DragDrop handlers: p1 comes from the drag data
-        ' and can be Nothing, and p2 is this square.
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_D4_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_D4.MouseMove
@@ -112,19 +105,19 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_D4_DragLeave(sender As Object, e As EventArgs) Handles pb_D4.DragLeave
-        DoBoardDragLeave(sender, e, (pb_D4))
+        DoBoardDragLeave(sender, e, pb_D4)
     End Sub
     Private Sub pb_D5_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_D5.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_D5_DragEnter(sender As Object, e As DragEventArgs) Handles pb_D5.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_D5_DragDrop(sender As Object, e As DragEventArgs) Handles pb_D5.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
     Private Sub pb_D5_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_D5.MouseMove
         DoBoardMouseMove(sender, e)
@@ -137,21 +130,21 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_D5_DragLeave(sender As Object, e As EventArgs) Handles pb_D5.DragLeave
-        DoBoardDragLeave(sender, e, (pb_D5))
+        DoBoardDragLeave(sender, e, pb_D5)
     End Sub
     Private Sub pb_D6_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_D6.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_D6_DragEnter(sender As Object, e As DragEventArgs) Handles pb_D6.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_D6_DragDrop(sender As Object, e As DragEventArgs) Handles pb_D6.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_D6_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_D6.MouseMove
@@ -165,21 +158,21 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_D6_DragLeave(sender As Object, e As EventArgs) Handles pb_D6.DragLeave
-        DoBoardDragLeave(sender, e, (pb_D6))
+        DoBoardDragLeave(sender, e, pb_D6)
     End Sub
     Private Sub pb_D3_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_D3.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_D3_DragEnter(sender As Object, e As DragEventArgs) Handles pb_D3.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_D3_DragDrop(sender As Object, e As DragEventArgs) Handles pb_D3.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_D3_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_D3.MouseMove
@@ -192,7 +185,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_D3_DragLeave(sender As Object, e As EventArgs) Handles pb_D3.DragLeave
-        DoBoardDragLeave(sender, e, (pb_D3))
+        DoBoardDragLeave(sender, e, pb_D3)
     End Sub
 
     Private Sub pb_C2_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_C2.MouseUp
@@ -200,14 +193,14 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_C2_DragEnter(sender As Object, e As DragEventArgs) Handles pb_C2.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_C2_DragDrop(sender As Object, e As DragEventArgs) Handles pb_C2.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_C2_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_C2.MouseMove
@@ -220,21 +213,19 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_C2_DragLeave(sender As Object, e As EventArgs) Handles pb_C2.DragLeave
-        DoBoardDragLeave(sender, e, (pb_C2))
+        DoBoardDragLeave(sender, e, pb_C2)
     End Sub
     Private Sub pb_C4_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_C4.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_C4_DragEnter(sender As Object, e As DragEventArgs) Handles pb_C4.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_C4_DragDrop(sender As Object, e As DragEventArgs) Handles pb_C4.DragDrop
-        ' Same split as above: p1 is the dragged square, or Nothing for foreign drag data, and p2
-        ' is the drop target.
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
 
     End Sub
 
@@ -248,20 +239,20 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_C4_DragLeave(sender As Object, e As EventArgs) Handles pb_C4.DragLeave
-        DoBoardDragLeave(sender, e, (pb_C4))
+        DoBoardDragLeave(sender, e, pb_C4)
     End Sub
     Private Sub pb_C5_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_C5.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_C5_DragEnter(sender As Object, e As DragEventArgs) Handles pb_C5.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_C5_DragDrop(sender As Object, e As DragEventArgs) Handles pb_C5.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_C5_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_C5.MouseMove
@@ -274,20 +265,20 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_C5_DragLeave(sender As Object, e As EventArgs) Handles pb_C5.DragLeave
-        DoBoardDragLeave(sender, e, (pb_C5))
+        DoBoardDragLeave(sender, e, pb_C5)
     End Sub
     Private Sub pb_C6_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_C6.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_C6_DragEnter(sender As Object, e As DragEventArgs) Handles pb_C6.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_C6_DragDrop(sender As Object, e As DragEventArgs) Handles pb_C6.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_C6_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_C6.MouseMove
@@ -300,21 +291,21 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_C6_DragLeave(sender As Object, e As EventArgs) Handles pb_C6.DragLeave
-        DoBoardDragLeave(sender, e, (pb_C6))
+        DoBoardDragLeave(sender, e, pb_C6)
     End Sub
     Private Sub pb_C3_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_C3.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_C3_DragEnter(sender As Object, e As DragEventArgs) Handles pb_C3.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_C3_DragDrop(sender As Object, e As DragEventArgs) Handles pb_C3.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_C3_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_C3.MouseMove
@@ -327,7 +318,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_C3_DragLeave(sender As Object, e As EventArgs) Handles pb_C3.DragLeave
-        DoBoardDragLeave(sender, e, (pb_C3))
+        DoBoardDragLeave(sender, e, pb_C3)
     End Sub
 
     Private Sub pb_B1_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B1.MouseUp
@@ -335,14 +326,14 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_B1_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B1.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_B1_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B1.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_B1_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_B1.MouseMove
@@ -355,21 +346,21 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B1_DragLeave(sender As Object, e As EventArgs) Handles pb_B1.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B1))
+        DoBoardDragLeave(sender, e, pb_B1)
     End Sub
     Private Sub pb_B2_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B2.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_B2_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B2.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_B2_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B2.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_B2_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_B2.MouseMove
@@ -382,7 +373,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B2_DragLeave(sender As Object, e As EventArgs) Handles pb_B2.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B2))
+        DoBoardDragLeave(sender, e, pb_B2)
     End Sub
 
     Private Sub pb_B4_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B4.MouseUp
@@ -390,14 +381,14 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_B4_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B4.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_B4_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B4.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_B4_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_B4.MouseMove
@@ -410,20 +401,20 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B4_DragLeave(sender As Object, e As EventArgs) Handles pb_B4.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B4))
+        DoBoardDragLeave(sender, e, pb_B4)
     End Sub
     Private Sub pb_B5_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B5.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_B5_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B5.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_B5_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B5.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_B5_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_B5.MouseMove
@@ -436,21 +427,19 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B5_DragLeave(sender As Object, e As EventArgs) Handles pb_B5.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B5))
+        DoBoardDragLeave(sender, e, pb_B5)
     End Sub
     Private Sub pb_B6_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B6.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
     Private Sub pb_B6_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B6.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
     Private Sub pb_B6_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B6.DragDrop
-        ' Same split as above: p1 is the dragged square, or Nothing for foreign drag data, and p2
-        ' is the drop target.
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
 
     End Sub
 
@@ -464,21 +453,21 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B6_DragLeave(sender As Object, e As EventArgs) Handles pb_B6.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B6))
+        DoBoardDragLeave(sender, e, pb_B6)
     End Sub
     Private Sub pb_B3_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_B3.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_B3_DragEnter(sender As Object, e As DragEventArgs) Handles pb_B3.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_B3_DragDrop(sender As Object, e As DragEventArgs) Handles pb_B3.DragDrop
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_B3_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_B3.MouseMove
@@ -491,23 +480,21 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub pb_B3_DragLeave(sender As Object, e As EventArgs) Handles pb_B3.DragLeave
-        DoBoardDragLeave(sender, e, (pb_B3))
+        DoBoardDragLeave(sender, e, pb_B3)
     End Sub
     Private Sub pb_A1_MouseUp(sender As Object, e As MouseEventArgs) Handles pb_A1.MouseUp
         DoBoardMouseUp(sender, e)
     End Sub
 
     Private Sub pb_A1_DragEnter(sender As Object, e As DragEventArgs) Handles pb_A1.DragEnter
-        Dim p1 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragEnter(sender, e, p1)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragEnter(sender, e, DropTarget)
     End Sub
 
     Private Sub pb_A1_DragDrop(sender As Object, e As DragEventArgs) Handles pb_A1.DragDrop
-        ' Same split as above: p1 is the dragged square, or Nothing for foreign drag data, and p2
-        ' is the drop target.
-        Dim p1 As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim p2 As PictureBox = DirectCast(sender, PictureBox)
-        DoBoardDragDrop(sender, e, p1, p2)
+        Dim SourceSquare As PictureBox = DirectCast(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropTarget As PictureBox = DirectCast(sender, PictureBox)
+        DoBoardDragDrop(sender, e, SourceSquare, DropTarget)
     End Sub
 
     Private Sub pb_A1_MouseMove(sender As Object, e As MouseEventArgs) Handles pb_A1.MouseMove
