@@ -235,7 +235,7 @@ Partial Public Class MainFrm
     End Sub
 
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SetUpTestPosition(sender As System.Object, e As System.EventArgs)
 
         InitPawns()
         Initplayers()
@@ -269,7 +269,7 @@ Partial Public Class MainFrm
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub LogReversedLoopRoute(sender As Object, e As EventArgs)
         Dim QueryResult = SQL.Get_String("select LoopRoute from LoopRoutes where StartingPoint='pb_B2' and Direction = 'LEFT' and LoopSize='S'")
         Dim tmpArr = QueryResult.Split(","c)
         Dim tmpLine As String = ""

@@ -50,7 +50,7 @@ Partial Public Class MainFrm
     Private Sub draw_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles draw.Click
 
         Dim Query As String
-        Dim ComPlayer As Integer
+        Dim OtherPlayer As Integer
         Dim msgAnswer As MsgBoxResult
 
         ' Any stage other than "Idle" allows an offer. This is wider than the "Running" test the
@@ -62,16 +62,16 @@ Partial Public Class MainFrm
 
             'familiarize other player
             Select Case CurrentPlayer
-                ' ComPlayer is the other seat of two. A CurrentPlayer outside 0 and 1 matches
-                ' neither case and leaves ComPlayer at 0, so the offer would be put to player 0.
+                ' OtherPlayer is the other seat of two. A CurrentPlayer outside 0 and 1 matches
+                ' neither case and leaves OtherPlayer at 0, so the offer would be put to player 0.
                 Case 0
-                    ComPlayer = 1
+                    OtherPlayer = 1
                 Case 1
-                    ComPlayer = 0
+                    OtherPlayer = 0
             End Select
 
             'addmessage
-            Query = Query & vbCrLf & PlayerSequence(ComPlayer).myAlias & ", do you accept a draw?"
+            Query = Query & vbCrLf & PlayerSequence(OtherPlayer).myAlias & ", do you accept a draw?"
 
             'present message
             msgAnswer = MsgBox(Query, MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel, "The game asks:")

@@ -414,9 +414,9 @@ Module MainMod
     Public Sub StrikePawn(ByRef Veld As PictureBox, Optional Tekst As String = "")
         Dim KillingField As PictureBox = Veld
         Dim WasteBin As PictureBox = MainFrm.WasteBin
-        Dim Str_PawnId As Integer = GetPawnInx(KillingField)
+        Dim VictimInx As Integer = GetPawnInx(KillingField)
         Try
-            If Str_PawnId = -1 Then
+            If VictimInx = -1 Then
                 MsgBox("Sub StrikePawn asked to strike empty field " & Veld.Name & ". Cannot comply, exiting sub.", MsgBoxStyle.OkOnly & MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -428,7 +428,7 @@ Module MainMod
                 ReDim Preserve KilledPawns(KilledPawnInx)
             End If
             KilledPawns(KilledPawnInx).MoveInx = MoveHistoryInx
-            KilledPawns(KilledPawnInx).PawnInx = Str_PawnId
+            KilledPawns(KilledPawnInx).PawnInx = VictimInx
             KilledPawns(KilledPawnInx).KillingField = KillingField
             MoveHistory(MoveHistoryInx).KillCount = MoveHistory(MoveHistoryInx).KillCount + 1
 
@@ -443,9 +443,9 @@ Module MainMod
             KillingField.BringToFront()
             KillingField.Image = Nothing
             KillingField.Tag = ""
-            Pawns(Str_PawnId).MyCurrentLocation.Tag = ""
+            Pawns(VictimInx).MyCurrentLocation.Tag = ""
             ' Pawns in WasteBin are skipped by GetPossibleMoves.
-            Pawns(Str_PawnId).MyCurrentLocation = WasteBin
+            Pawns(VictimInx).MyCurrentLocation = WasteBin
         Catch ex As Exception
             If Debugrun Then WriteLog("------ERROR DUMP------")
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
@@ -511,7 +511,7 @@ Module MainMod
         Dim tempCount As Integer = 0
         ' When YellowMoveCount is a multiple of 5 (0, 5, 10, ...), the move at index 0 is played
         ' instead of a random one.
-        Dim Debugger As Integer = YellowMoveCount Mod 5
+        Dim MoveCountMod5 As Integer = YellowMoveCount Mod 5
         Dim GekozenInx As Integer
         ' Only index 0 is checked for a kill, so a kill is played only when it sits there.
         ' PossibleMoves must not be Nothing here, which SwapPlayers checks before calling.
@@ -537,7 +537,7 @@ Module MainMod
             Randomize()
 
             If tempMove IsNot Nothing Then
-                If Debugger = 0 Then
+                If MoveCountMod5 = 0 Then
                     Bron = PossibleMoves(0).Source
                     Bestemming = PossibleMoves(0).Destination
                 Else
@@ -559,8 +559,8 @@ Module MainMod
         DoBoardDragDrop(Bestemming, Nothing, Bron, Bestemming)
     End Sub
     Public Sub DeclareWinner()
-        Dim winner As Integer = CurrentPlayer
-        Dim msg As String = PlayerSequence(winner).myAlias & " has no more playable pieces." & vbNewLine
+        Dim loser As Integer = CurrentPlayer
+        Dim msg As String = PlayerSequence(loser).myAlias & " has no more playable pieces." & vbNewLine
 
         Select Case PlayerSequence(CurrentPlayer).myColor
             Case "Red"

@@ -62,19 +62,19 @@ Module SQL
 
         ' kan IN ALLE Gevallen worden gebruikt
         ExecuteSQL = False
-        Dim dummy As Boolean = False
+        Dim Succes As Boolean = False
         Try
             If Connect.State = ConnectionState.Closed Then Connect.Open()
             Dim Cmd As SQLiteCommand = Connect.CreateCommand()
             Cmd.CommandText = SQLCmd
             Cmd.ExecuteNonQuery()
             Cmd.Dispose()
-            dummy = True
+            Succes = True
         Catch ex As Exception
             If Debugrun Then WriteLog("[ExecuteSQL] error: " & ex.Message)
             MsgBox("[ExecuteSQL] error: " & ex.Message, MsgBoxStyle.Exclamation, "The Game says:")
         Finally
-            ExecuteSQL = dummy
+            ExecuteSQL = Succes
         End Try
     End Function
 
@@ -82,7 +82,7 @@ Module SQL
 
         ' kan IN ALLE Gevallen worden gebruikt
         RemoveSaveGame = False
-        Dim dummy As Boolean = False
+        Dim Succes As Boolean = False
         Try
             ' Closes and reopens even an open connection, so the delete runs on a fresh open and
             ' not on one that may still hold an earlier reader.
@@ -93,12 +93,12 @@ Module SQL
             If GameId <> -1 Then Cmd.Parameters.AddWithValue("@GME_ID", GameId)
             Cmd.ExecuteNonQuery()
             Cmd.Dispose()
-            dummy = True
+            Succes = True
         Catch ex As Exception
             If Debugrun Then WriteLog("[RemoveSaveGame] error: " & ex.Message)
             MsgBox("[RemoveSaveGame] error: " & ex.Message, MsgBoxStyle.Exclamation, "Alquerque says:")
         Finally
-            RemoveSaveGame = dummy
+            RemoveSaveGame = Succes
         End Try
     End Function
 
@@ -351,7 +351,7 @@ Module SQL
     ''' row, the value is null, or the query fails. The connection is closed both before and after.
     ''' </summary>
     Friend Function Get_String(ByVal MySQL As String) As String
-        Dim Dummy As String = ""
+        Dim Result As String = ""
         If Debugrun Then WriteLog("[Get_String] start")
         Try
             Connect.Close()
@@ -363,12 +363,12 @@ Module SQL
 
             If R.HasRows Then
                 If Not (IsDBNull(R(0))) Then
-                    Dummy = CType(R(0), String)
+                    Result = CType(R(0), String)
                 Else
-                    Dummy = ""
+                    Result = ""
                 End If
             Else
-                Dummy = ""
+                Result = ""
             End If
 
             Cmd.Dispose()
@@ -381,10 +381,10 @@ Module SQL
 
         Catch ex As Exception
             MsgBox("[Get_String] error " & ex.Message, MsgBoxStyle.Exclamation, "SQL says:")
-            Dummy = ""
+            Result = ""
         Finally
             If Debugrun Then WriteLog("[Get_String] einde")
-            Get_String = Dummy
+            Get_String = Result
         End Try
     End Function
 

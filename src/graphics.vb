@@ -5,26 +5,27 @@ Public Class graphics
     End Sub
 
     Private Sub ProcessDice()
-        Dim x As Integer
+        Dim Thrower As Integer
         Dim myLine As String = ""
 
         ' The total is stored for the player who just threw, before CurrentPlayer is switched
         ' below.
         PlayerSequence(CurrentPlayer).DobbelstenenTotaal = DobbelstenenTotaal
 
-        ' After this block, x is the player who just threw and CurrentPlayer is the other one.
-        x = -1
+        ' After this block, Thrower is the player who just threw and CurrentPlayer is the other
+        ' one.
+        Thrower = -1
         If CurrentPlayer = 0 Then
-            x = 0
+            Thrower = 0
             CurrentPlayer = 1
         Else
-            x = 1
+            Thrower = 1
             CurrentPlayer = 0
         End If
 
         ' A throw always totals 2 to 12, so a zero total means that player has not thrown yet this
         ' round. The next player is prompted to throw.
-        If (PlayerSequence(CurrentPlayer).DobbelstenenTotaal = 0) Or (PlayerSequence(x).DobbelstenenTotaal = 0) Then
+        If (PlayerSequence(CurrentPlayer).DobbelstenenTotaal = 0) Or (PlayerSequence(Thrower).DobbelstenenTotaal = 0) Then
             System.Threading.Thread.Sleep(500)
             Me.txt_info.Text = PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
             Select Case PlayerSequence(CurrentPlayer).myColor
@@ -41,7 +42,7 @@ Public Class graphics
                 Call pb_cast_Click(Nothing, Nothing)
             End If
 
-        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal = PlayerSequence(x).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal = PlayerSequence(Thrower).DobbelstenenTotaal Then
             Me.txt_info.Text = "Both players threw " & DobbelstenenTotaal & ". " & Chr(13) & Chr(10) & PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
             Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
@@ -54,7 +55,7 @@ Public Class graphics
             If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
                 Call pb_cast_Click(Nothing, Nothing)
             End If
-        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal > PlayerSequence(x).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal > PlayerSequence(Thrower).DobbelstenenTotaal Then
             System.Threading.Thread.Sleep(500)
 
             myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & Chr(13) & Chr(10)
@@ -89,10 +90,10 @@ Public Class graphics
             If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
                 Call DoBestMove()
             End If
-        ElseIf PlayerSequence(x).DobbelstenenTotaal > PlayerSequence(CurrentPlayer).DobbelstenenTotaal Then
+        ElseIf PlayerSequence(Thrower).DobbelstenenTotaal > PlayerSequence(CurrentPlayer).DobbelstenenTotaal Then
             System.Threading.Thread.Sleep(500)
 
-            CurrentPlayer = x
+            CurrentPlayer = Thrower
 
             myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & Chr(13) & Chr(10)
             myLine = myLine & PlayerSequence(1).myAlias & " threw " & PlayerSequence(1).DobbelstenenTotaal & Chr(13) & Chr(10)
