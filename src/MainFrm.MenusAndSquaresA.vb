@@ -413,16 +413,15 @@ Partial Public Class MainFrm
         End If
         'MoveIndex=-1 means cancelled
         If MoveIndex <> -1 Then
-            ' Past the cancel check, MoveIndex indexes PossibleMoves, and its Source and
-            ' Destination are cast back to the board squares they refer to.
-            Dim src = DirectCast(PossibleMoves(MoveIndex).Source, PictureBox)
-            Dim dest = DirectCast(PossibleMoves(MoveIndex).Destination, PictureBox)
-            Dim dropSender As Object = dest
+            ' Past the cancel check, MoveIndex indexes PossibleMoves, whose Source and Destination
+            ' are the board squares of the move.
+            Dim src = PossibleMoves(MoveIndex).Source
+            Dim dest = PossibleMoves(MoveIndex).Destination
             ' Passing Nothing as the DragEventArgs replays the chosen move through the same
             ' routine a mouse drop uses, so listed moves and dragged moves update the board the
             ' same way. DoBoardDragDrop must therefore cope with a missing e when called from
             ' here.
-            DoBoardDragDrop(dropSender, Nothing, src, dest)
+            DoBoardDragDrop(dest, Nothing, src, dest)
             MoveIndex = -1
         End If
     End Sub
@@ -499,7 +498,7 @@ Partial Public Class MainFrm
         ' Rules.chm is looked up in the folder of the program path given as command-line argument
         ' 0, not in the working directory.
         Dim RulesFile = Path.GetDirectoryName(System.Environment.GetCommandLineArgs(0)) & "\Rules.chm"
-        Help.ShowHelp(DirectCast(Me, Control), RulesFile)
+        Help.ShowHelp(Me, RulesFile)
 
     End Sub
     Private Sub ProfessorFinkelsSurakartaGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfessorFinkelsSurakartaGameToolStripMenuItem.Click

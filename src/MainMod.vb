@@ -412,9 +412,8 @@ Module MainMod
     ''' changes nothing.
     ''' </summary>
     Public Sub StrikePawn(ByRef Veld As PictureBox, Optional Tekst As String = "")
-        Dim KillingField As PictureBox = Veld
         Dim WasteBin As PictureBox = MainFrm.WasteBin
-        Dim VictimInx As Integer = GetPawnInx(KillingField)
+        Dim VictimInx As Integer = GetPawnInx(Veld)
         Try
             If VictimInx = -1 Then
                 MsgBox("Sub StrikePawn asked to strike empty field " & Veld.Name & ". Cannot comply, exiting sub.", MsgBoxStyle.OkOnly & MsgBoxStyle.Exclamation)
@@ -429,10 +428,9 @@ Module MainMod
             End If
             KilledPawns(KilledPawnInx).MoveInx = MoveHistoryInx
             KilledPawns(KilledPawnInx).PawnInx = VictimInx
-            KilledPawns(KilledPawnInx).KillingField = KillingField
+            KilledPawns(KilledPawnInx).KillingField = Veld
             MoveHistory(MoveHistoryInx).KillCount = MoveHistory(MoveHistoryInx).KillCount + 1
 
-            WasteBin = MainFrm.WasteBin
             graphics.pb_ghost.Parent = Veld
             graphics.pb_ghost.Location = New Point(0, 0)
             graphics.pb_ghost.Visible = True
@@ -440,9 +438,9 @@ Module MainMod
             Application.DoEvents()
             Threading.Thread.Sleep(500)
             graphics.pb_ghost.Visible = False
-            KillingField.BringToFront()
-            KillingField.Image = Nothing
-            KillingField.Tag = ""
+            Veld.BringToFront()
+            Veld.Image = Nothing
+            Veld.Tag = ""
             Pawns(VictimInx).MyCurrentLocation.Tag = ""
             ' Pawns in WasteBin are skipped by GetPossibleMoves.
             Pawns(VictimInx).MyCurrentLocation = WasteBin
@@ -725,12 +723,6 @@ Module MainMod
             Dim y As Long = MainFrm.pb_temp.Location.Y
             Dim xx_dest As Long = Bestemming.Location.X
             Dim yy_dest As Long = Bestemming.Location.Y
-
-
-            x = MainFrm.pb_temp.Location.X
-            y = MainFrm.pb_temp.Location.Y
-            xx_dest = Bestemming.Location.X
-            yy_dest = Bestemming.Location.Y
             ' Equal rows take this branch, which also keeps Math.Abs(y - yy_dest) from being zero
             ' in the division below.
             If y = yy_dest Then ' Horizontaal op gelijke hoogte
@@ -792,7 +784,7 @@ Module MainMod
     ''' </summary>
     Public Sub DisAllowDropOnAll()
         For Each objControl In MainFrm.Controls.OfType(Of PictureBox)()
-            If Left(objControl.Name, 3) = "pb_" Then DirectCast(objControl, PictureBox).AllowDrop = False
+            If Left(objControl.Name, 3) = "pb_" Then objControl.AllowDrop = False
         Next
     End Sub
     Public Sub Info(tekst As String)
@@ -803,10 +795,9 @@ Module MainMod
     End Sub
 
     Public Function GetErrorLineNumber(ByRef ex As Exception) As String
-        Dim st As New StackTrace(True)
         ' Frame 0 of the exception's trace is where it was thrown. The line number is 0 when no
         ' symbol file is available.
-        st = New StackTrace(ex, True)
+        Dim st As New StackTrace(ex, True)
         Return "Error at Line: " & st. _
                                    GetFrame(0). _
                                    GetFileLineNumber. _

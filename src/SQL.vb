@@ -606,18 +606,12 @@ Module SQL
             Dim My_QRY As String
             Dim QRYPart1 As String
             Dim QRYPart2 As String
-            Dim CanMove As Boolean
             ' SQL insert met velden en pawns
             QRYPart1 = "insert into Pawns (INX , GME_ID ,MyCurrentLocation ,MyBaseLocation, MyColour, CanMove," &
                     " Destinations, KillRoute ) " &
                     " VALUES ("
 
             For I As Integer = 0 To Pawns.Length - 1 Step 1
-                If Pawns(I).CanMove = True Then
-                    CanMove = True
-                Else
-                    CanMove = False
-                End If
                 ' CanMove goes into the SQL text as the word True or False, not as a bound
                 ' parameter.
                 QRYPart2 = CStr(I) & "," &
@@ -625,7 +619,7 @@ Module SQL
                                 "@MyCurrentLocation," &
                                 "@MyBaseLocation," &
                                 "@MyColour," &
-                                CStr(CanMove) & "," &
+                                CStr(Pawns(I).CanMove) & "," &
                                 "@Destinations," &
                                 "@KillRoute);"
 
