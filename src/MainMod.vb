@@ -488,7 +488,7 @@ Module MainMod
             DeclareWinner()
             Exit Sub
         End If
-        If GameStage = "Running" And PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+        If GameStage = "Running" And PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
             If MainFrm.autoplay.Enabled Then
                 MainFrm.txt_info.Text = "Game in autoplay mode..."
             Else

@@ -38,12 +38,12 @@ Public Class graphics
             ' 2 opties;
             ' 1. Als de Computer een keer het hoogste gooit, dan is hij aan de beurt en zal een zet doen
             ' 2. Als de mens het eerst aan de beurt is, dan moet je op Throw Dice klikken
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Call pb_cast_Click(Nothing, Nothing)
             End If
 
         ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal = PlayerSequence(Thrower).DobbelstenenTotaal Then
-            Me.txt_info.Text = "Both players threw " & DobbelstenenTotaal & ". " & Chr(13) & Chr(10) & PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
+            Me.txt_info.Text = "Both players threw " & DobbelstenenTotaal & ". " & vbCrLf & PlayerSequence(CurrentPlayer).myAlias & " throw the Dice."
             Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Green"
                     Me.pb_curr_player.Image = Me.pb_green.Image
@@ -52,15 +52,15 @@ Public Class graphics
             End Select
             PlayerSequence(0).DobbelstenenTotaal = 0
             PlayerSequence(1).DobbelstenenTotaal = 0
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Call pb_cast_Click(Nothing, Nothing)
             End If
         ElseIf PlayerSequence(CurrentPlayer).DobbelstenenTotaal > PlayerSequence(Thrower).DobbelstenenTotaal Then
             System.Threading.Thread.Sleep(500)
 
-            myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & Chr(13) & Chr(10)
-            myLine = myLine & PlayerSequence(1).myAlias & " threw " & PlayerSequence(1).DobbelstenenTotaal & Chr(13) & Chr(10)
-            myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " starts the game." & Chr(13) & Chr(10)
+            myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & vbCrLf
+            myLine = myLine & PlayerSequence(1).myAlias & " threw " & PlayerSequence(1).DobbelstenenTotaal & vbCrLf
+            myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " starts the game." & vbCrLf
             myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " make your move."
 
             MainFrm.txt_info.Text = myLine
@@ -80,14 +80,14 @@ Public Class graphics
                     Call GetPossibleMoves("Yellow")
             End Select
             ' Autoplay is offered only when both players are computer opponents.
-            If PlayerSequence(0).myTypeOfPlayer = "Computer Opponent" And PlayerSequence(1).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(0).myTypeOfPlayer = ComputerOpponent And PlayerSequence(1).myTypeOfPlayer = ComputerOpponent Then
                 MainFrm.autoplay.Enabled = True
                 MainFrm.autoplay.Visible = True
             Else
                 MainFrm.autoplay.Enabled = False
                 MainFrm.autoplay.Visible = False
             End If
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Call DoBestMove()
             End If
         ElseIf PlayerSequence(Thrower).DobbelstenenTotaal > PlayerSequence(CurrentPlayer).DobbelstenenTotaal Then
@@ -95,9 +95,9 @@ Public Class graphics
 
             CurrentPlayer = Thrower
 
-            myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & Chr(13) & Chr(10)
-            myLine = myLine & PlayerSequence(1).myAlias & " threw " & PlayerSequence(1).DobbelstenenTotaal & Chr(13) & Chr(10)
-            myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " starts the game." & Chr(13) & Chr(10)
+            myLine = PlayerSequence(0).myAlias & " threw " & PlayerSequence(0).DobbelstenenTotaal & vbCrLf
+            myLine = myLine & PlayerSequence(1).myAlias & " threw " & PlayerSequence(1).DobbelstenenTotaal & vbCrLf
+            myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " starts the game." & vbCrLf
             myLine = myLine & PlayerSequence(CurrentPlayer).myAlias & " make your move."
 
             MainFrm.txt_info.Text = myLine
@@ -114,14 +114,14 @@ Public Class graphics
                     MainFrm.pctCurrPlayer.Image = Me.pb_yellow_75.Image
                     Call GetPossibleMoves("Yellow")
             End Select
-            If PlayerSequence(0).myTypeOfPlayer = "Computer Opponent" And PlayerSequence(1).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(0).myTypeOfPlayer = ComputerOpponent And PlayerSequence(1).myTypeOfPlayer = ComputerOpponent Then
                 MainFrm.autoplay.Enabled = True
                 MainFrm.autoplay.Visible = True
             Else
                 MainFrm.autoplay.Enabled = False
                 MainFrm.autoplay.Visible = False
             End If
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Call DoBestMove()
             End If
         End If
