@@ -416,7 +416,7 @@ Module MainMod
         Dim VictimInx As Integer = GetPawnInx(Veld)
         Try
             If VictimInx = -1 Then
-                MsgBox("Sub StrikePawn asked to strike empty field " & Veld.Name & ". Cannot comply, exiting sub.", MsgBoxStyle.OkOnly & MsgBoxStyle.Exclamation)
+                MsgBox("Sub StrikePawn asked to strike empty field " & Veld.Name & ". Cannot comply, exiting sub.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If KilledPawns Is Nothing Then
